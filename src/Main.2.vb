@@ -9,10 +9,10 @@ Partial Public Class Main
     ''' exception along the way, not only a network failure, ends in the Catch block, which replaces
     ''' every field with "???".
     ''' </summary>
-    Private Sub OnLookupClick(ByVal e As Object, ByVal o As System.EventArgs)
+    Private Sub OnLookupClick(ByVal e As Object, ByVal o As System.EventArgs) Handles Button2.Click
         ' This entry is added before the request starts. A failed lookup therefore leaves two
         ' entries in the log: this one and "Timeout..". A successful one adds nothing more here.
-        My.Forms.Log.GetListBox1().Items.Add("Checking ip...")
+        My.Forms.Log.LogListBox.Items.Add("Checking ip...")
         Try
 
             ' The contents of TextBox1 are appended to the end of the URL as they stand, with no
@@ -795,7 +795,7 @@ Partial Public Class Main
         Catch ex As Exception
             ' Every exception type gets the same log entry and message, so the log cannot tell a
             ' timeout from a parse or resource failure.
-            My.Forms.Log.GetListBox1().Items.Add("Timeout..")
+            My.Forms.Log.LogListBox.Items.Add("Timeout..")
             ' MsgBox is modal, so the field resets below run only after the user dismisses it.
             ' Until then, the fields still show the previous lookup's values. PictureBox1 is never
             ' touched in this block, so the last flag stays on screen after a failure.

@@ -9,14 +9,14 @@ Partial Public Class Main
     ''' service, hands the response to GeoIP(), and picks a flag image from TextBox9. If any step
     ''' throws, it logs the failure, tells the user, and resets all twelve text boxes.
     ''' </summary>
-    Private Sub HandleLookupKeyDown(ByVal e As Object, ByVal o As System.Windows.Forms.KeyEventArgs)
+    Private Sub HandleLookupKeyDown(ByVal e As Object, ByVal o As System.Windows.Forms.KeyEventArgs) Handles TextBox1.KeyDown
         ' Only Enter starts a lookup; every other key falls through and nothing is sent. Pressing
         ' Enter again repeats the whole request, even for the same text.
         If o.KeyCode = Keys.Enter Then
             ' This log entry is added before the request is sent, so it appears for every Enter
             ' press, including lookups that later fail and add the failure entry in the Catch
             ' block.
-            Log.ListBox1.Items.Add(LocalizedStrings.StringTable.GetString(17556))
+            Log.LogListBox.Items.Add(LocalizedStrings.StringTable.GetString(17556))
 
             ' The Try block spans the request, the read, GeoIP() and the flag selection, so the
             ' caller never sees an exception from this handler. Every failure is turned into a log
@@ -287,7 +287,7 @@ Partial Public Class Main
                 ' request, the network call, reading the stream, GeoIP(), or loading a flag
                 ' resource. A failure after some flag lines have already run still leads to the
                 ' full reset below.
-                Log.ListBox1.Items.Add(LocalizedStrings.StringTable.GetString(19512))
+                Log.LogListBox.Items.Add(LocalizedStrings.StringTable.GetString(19512))
 
                 ' MsgBox is modal, so the text boxes below are reset only after the user dismisses
                 ' the message. Until then they still show whatever they held when the exception

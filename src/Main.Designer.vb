@@ -1,38 +1,53 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class Main
     Inherits System.Windows.Forms.Form
 
-    Friend WithEvents _toolTip1 As System.Windows.Forms.ToolTip
-    Friend WithEvents _notifyIcon1 As System.Windows.Forms.NotifyIcon
-    Friend WithEvents _imageList1 As System.Windows.Forms.ImageList
-    Friend WithEvents _menuStrip1 As System.Windows.Forms.MenuStrip
-    Friend WithEvents _helpToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _licenceToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _aboutToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _settingsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _alwaysOnTopToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _logToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _timer1 As System.Windows.Forms.Timer
-    Friend WithEvents _toolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents _minimizeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _toolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents _resetRenewYourIpToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _clearDnsCacheToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _toolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents _exitToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _tabPage2 As System.Windows.Forms.TabPage
-    Friend WithEvents _pictureBox2 As System.Windows.Forms.PictureBox
-    Friend WithEvents _groupBox1 As System.Windows.Forms.GroupBox
-    Friend WithEvents _label19 As System.Windows.Forms.Label
-    Friend WithEvents _button22 As System.Windows.Forms.Button
-    Friend WithEvents _textBox3 As System.Windows.Forms.TextBox
-    Friend WithEvents _label18 As System.Windows.Forms.Label
-    Friend WithEvents _label17 As System.Windows.Forms.Label
-    Friend WithEvents _label16 As System.Windows.Forms.Label
-    Friend WithEvents _button1 As System.Windows.Forms.Button
-    Friend WithEvents _textBox2 As System.Windows.Forms.TextBox
-    Friend WithEvents _textBox1 As System.Windows.Forms.TextBox
-    Friend WithEvents _label15 As System.Windows.Forms.Label
-    Friend WithEvents _label14 As System.Windows.Forms.Label
-    Friend WithEvents _tabControl1 As System.Windows.Forms.TabControl
-    Friend WithEvents _tabPage1 As System.Windows.Forms.TabPage
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso _components IsNot Nothing Then
+                _components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private _components As System.ComponentModel.IContainer
+
+    Friend WithEvents ToolTip As System.Windows.Forms.ToolTip
+    Friend WithEvents NotifyIcon As System.Windows.Forms.NotifyIcon
+    Friend WithEvents ImageList As System.Windows.Forms.ImageList
+    Friend WithEvents MainMenu As System.Windows.Forms.MenuStrip
+    Friend WithEvents FirstMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SecondMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ThirdMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FourthMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FifthMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SixthMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Timer As System.Windows.Forms.Timer
+    Friend WithEvents FirstSeparator As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents SeventhMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SecondSeparator As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents EighthMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents NinthMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ThirdSeparator As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents TenthMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TabPage As System.Windows.Forms.TabPage
+    Friend WithEvents PictureBox As System.Windows.Forms.PictureBox
+    Friend WithEvents GroupBox As System.Windows.Forms.GroupBox
+    Friend WithEvents FirstLabel As System.Windows.Forms.Label
+    Friend WithEvents FirstButton As System.Windows.Forms.Button
+    Friend WithEvents FirstTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents SecondLabel As System.Windows.Forms.Label
+    Friend WithEvents ThirdLabel As System.Windows.Forms.Label
+    Friend WithEvents FourthLabel As System.Windows.Forms.Label
+    Friend WithEvents SecondButton As System.Windows.Forms.Button
+    Friend WithEvents SecondTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents ThirdTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents FifthLabel As System.Windows.Forms.Label
+    Friend WithEvents SixthLabel As System.Windows.Forms.Label
+    Friend WithEvents TabControl As System.Windows.Forms.TabControl
 End Class

@@ -836,4 +836,112 @@ Partial Public Class Main
 
     End Sub
 
+    ' The service's last answer, read by GeoIP().
+    Private _cachedText As String
+
+    Friend Function GetTextBox1() As System.Windows.Forms.TextBox
+        Return Me.TextBox1
+    End Function
+
+    Friend Function GetTextBox2() As System.Windows.Forms.TextBox
+        Return Me.TextBox2
+    End Function
+
+    Friend Function GetTextBox3() As System.Windows.Forms.TextBox
+        Return Me.TextBox3
+    End Function
+
+    Friend Function GetTextBox4() As System.Windows.Forms.TextBox
+        Return Me.TextBox4
+    End Function
+
+    Friend Function GetTextBox5() As System.Windows.Forms.TextBox
+        Return Me.TextBox5
+    End Function
+
+    Friend Function GetTextBox6() As System.Windows.Forms.TextBox
+        Return Me.TextBox6
+    End Function
+
+    Friend Function GetTextBox7() As System.Windows.Forms.TextBox
+        Return Me.TextBox7
+    End Function
+
+    Friend Function GetTextBox8() As System.Windows.Forms.TextBox
+        Return Me.TextBox8
+    End Function
+
+    Friend Function GetTextBox9() As System.Windows.Forms.TextBox
+        Return Me.TextBox9
+    End Function
+
+    Friend Function GetTextBox10() As System.Windows.Forms.TextBox
+        Return Me.TextBox10
+    End Function
+
+    Friend Function GetTextBox11() As System.Windows.Forms.TextBox
+        Return Me.TextBox11
+    End Function
+
+    Friend Function GetTextBox12() As System.Windows.Forms.TextBox
+        Return Me.TextBox12
+    End Function
+
+    Friend Function GetPictureBox1() As System.Windows.Forms.PictureBox
+        Return Me.PictureBox1
+    End Function
+
+    ''' <summary>
+    ''' Fills TextBox2 to TextBox12 from the service's XML answer in _cachedText. An answer that is
+    ''' not XML throws, and the caller's Catch handles it.
+    ''' </summary>
+    Private Sub GeoIP()
+        Dim answer As XElement = XElement.Parse(_cachedText)
+        Me.TextBox2.Text = answer.<Ip>.Value
+        Me.TextBox3.Text = answer.<Isp>.Value
+        Me.TextBox4.Text = answer.<Organization>.Value
+        Me.TextBox9.Text = answer.<CountryName>.Value
+        Me.TextBox5.Text = answer.<CountryCode>.Value
+        Me.TextBox6.Text = answer.<RegionName>.Value
+        Me.TextBox7.Text = answer.<City>.Value
+        Me.TextBox8.Text = answer.<ZipCode>.Value
+        Me.TextBox10.Text = answer.<Latitude>.Value
+        Me.TextBox11.Text = answer.<Longitude>.Value
+        Me.TextBox12.Text = answer.<TimeZone>.Value
+    End Sub
+
+    Private Sub Timer_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Timer.Tick
+        ' The lookup button is usable only while there is an address to look up.
+        Me.Button2.Enabled = Me.TextBox1.Text <> ""
+    End Sub
+
+    Private Sub ThirdMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ThirdMenuItem.Click
+        About.Show()
+    End Sub
+
+    Private Sub SixthMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SixthMenuItem.Click
+        Log.Show()
+    End Sub
+
+    Private Sub FifthMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles FifthMenuItem.Click
+        Me.TopMost = Me.FifthMenuItem.Checked
+    End Sub
+
+    Private Sub SeventhMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SeventhMenuItem.Click
+        Me.WindowState = FormWindowState.Minimized
+    End Sub
+
+    Private Sub EighthMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles EighthMenuItem.Click
+        Shell("ipconfig /release", AppWinStyle.Hide, True)
+        Shell("ipconfig /renew", AppWinStyle.Hide)
+    End Sub
+
+    Private Sub NinthMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles NinthMenuItem.Click
+        Shell("ipconfig /flushdns", AppWinStyle.Hide)
+    End Sub
+
+    Private Sub TenthMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles TenthMenuItem.Click
+        Me.Close()
+    End Sub
+
 End Class

@@ -1,0 +1,20 @@
+Imports System.Reflection
+Imports Microsoft.VisualBasic.ApplicationServices
+Imports Xunit
+
+<Collection("Program")>
+Public Class StartTests
+    <Fact>
+    Public Sub TheProgramOpensMainWithItsMenusTabsAndImages()
+        Dim application As New WindowsApplication1.My.MyApplication()
+        application.GetType().GetMethod("OnCreateMainForm", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(application, Nothing)
+        Using main As WindowsApplication1.Main = GetType(WindowsFormsApplicationBase).GetProperty("MainForm", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(application)
+            Assert.Equal({main.FourthMenuItem, main.FirstMenuItem}, main.MainMenu.Items.Cast(Of Object)())
+            Assert.Equal({main.FifthMenuItem, main.SeventhMenuItem, main.FirstSeparator, main.SixthMenuItem, main.SecondSeparator, main.EighthMenuItem, main.NinthMenuItem, main.ThirdSeparator, main.TenthMenuItem}, main.FourthMenuItem.DropDownItems.Cast(Of Object)())
+            Assert.Equal({main.ThirdMenuItem, main.SecondMenuItem}, main.FirstMenuItem.DropDownItems.Cast(Of Object)())
+            Assert.Equal({main.TabPage1, main.TabPage}, main.TabControl.TabPages.Cast(Of Object)())
+            Assert.Equal(135, main.ImageList.Images.Count)
+            Assert.True(main.NotifyIcon.Visible AndAlso main.Timer.Enabled)
+        End Using
+    End Sub
+End Class
