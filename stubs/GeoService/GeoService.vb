@@ -45,7 +45,7 @@ Public Module GeoService
     ' Whether the network written as address/bits holds the address.
     Private Function Holds(ByVal network As String, ByVal address As IPAddress) As Boolean
         Dim parts As String() = network.Split("/"c)
-        Dim mask As UInteger = If(CInt(parts(1)) = 0, 0UI, UInteger.MaxValue << (32 - CInt(parts(1))))
+        Dim mask As UInteger = UInteger.MaxValue << (32 - CInt(parts(1)))
         Return (Number(IPAddress.Parse(parts(0))) And mask) = (Number(address) And mask)
     End Function
 
