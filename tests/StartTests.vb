@@ -15,6 +15,7 @@ Public Class StartTests
             Assert.Equal({main.TabPage1, main.TabPage}, main.TabControl.TabPages.Cast(Of Object)())
             Assert.Equal(135, main.ImageList.Images.Count)
             Assert.True(main.NotifyIcon.Visible AndAlso main.Timer.Enabled)
+            Assert.NotNull(main.NotifyIcon.Icon)
         End Using
     End Sub
 End Class
