@@ -40,6 +40,7 @@ Partial Public Class Main
                 ' any use of _cachedText inside GeoIP() sees this lookup's response rather than an
                 ' earlier one. ReadToEnd returns an empty string for an empty body.
                 _cachedText = readStream.ReadToEnd
+                httpResponse.Close()
                 ' GeoIP() must run before the flag comparisons. They all read TextBox9 afterwards,
                 ' so they see whatever text TextBox9 holds once GeoIP() returns, not what it held
                 ' before the request.

@@ -18,7 +18,7 @@ Public Class LookupTests
     <Fact>
     Public Sub LookupByButtonFillsTheBoxesFromTheServiceAndPicksAFlag()
         Using main As WindowsApplication1.Main = ReadyToLookUp("198.51.100.7")
-            main.Button2.PerformClick()
+            Assert.Equal(0, ProgramFixture.DismissingDialogs(Sub() main.Button2.PerformClick()))
             Assert.Equal({"198.51.100.7", "Lindenfeld Online", "Lindenfeld Werke", "Germany", "DE", "Nordmark", "Lindenfeld", "12345", "52.30", "11.90", "Europe/Berlin"},
                          {main.TextBox2.Text, main.TextBox3.Text, main.TextBox4.Text, main.TextBox9.Text, main.TextBox5.Text, main.TextBox6.Text, main.TextBox7.Text, main.TextBox8.Text, main.TextBox10.Text, main.TextBox11.Text, main.TextBox12.Text})
             Assert.NotNull(main.PictureBox1.Image)

@@ -1,5 +1,5 @@
 ' Stand-in for the geolocation service that the program asks, which cannot be reached from here.
-' It answers the address at the end of the request path (none: the caller's own) with the row of
+' It answers the address in the request's ip parameter (none: the caller's own) with the row of
 ' ranges.csv whose network holds it, as the service's XML answer; 404 when no row holds it, 400
 ' when it is no IPv4 address. The program reaches it through the proxy setting (http_proxy).
 ' Usage: mono GeoService.exe PORT
@@ -18,8 +18,7 @@ Public Module GeoService
         listener.Start()
         Do
             Dim context As HttpListenerContext = listener.GetContext()
-            Dim path As String = context.Request.Url.AbsolutePath
-            Dim asked As String = If(path.Contains(".asp"), path.Substring(path.IndexOf(".asp") + 4), "")
+            Dim asked As String = If(context.Request.QueryString("ip"), "")
             If asked = "" Then asked = context.Request.RemoteEndPoint.Address.ToString()
             Dim address As IPAddress = Nothing
             Dim body As String = ""
