@@ -21,20 +21,20 @@ Partial Class Main
     Friend WithEvents NotifyIcon As System.Windows.Forms.NotifyIcon
     Friend WithEvents ImageList As System.Windows.Forms.ImageList
     Friend WithEvents MainMenu As System.Windows.Forms.MenuStrip
-    Friend WithEvents FirstMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents SecondMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ThirdMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents FourthMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents FifthMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents SixthMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HelpToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LicenceToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AboutToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SettingsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AlwaysOnTopToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LogToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents Timer As System.Windows.Forms.Timer
-    Friend WithEvents FirstSeparator As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents SeventhMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents SecondSeparator As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents EighthMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents NinthMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ThirdSeparator As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents TenthMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MinimizeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ResetRenewYourIpToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ClearDnsCacheToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ExitToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents TabPage As System.Windows.Forms.TabPage
     Friend WithEvents PictureBox As System.Windows.Forms.PictureBox
     Friend WithEvents GroupBox As System.Windows.Forms.GroupBox

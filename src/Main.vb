@@ -11,19 +11,19 @@ Partial Public Class Main
         Me.Label9 = New System.Windows.Forms.Label
         Me.NotifyIcon = New System.Windows.Forms.NotifyIcon(Me._components)
         Me.MainMenu = New System.Windows.Forms.MenuStrip
-        Me.FourthMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.FifthMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.SeventhMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.FirstSeparator = New System.Windows.Forms.ToolStripSeparator
-        Me.SixthMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.SecondSeparator = New System.Windows.Forms.ToolStripSeparator
-        Me.EighthMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.NinthMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.ThirdSeparator = New System.Windows.Forms.ToolStripSeparator
-        Me.TenthMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.FirstMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.ThirdMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.SecondMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.SettingsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.AlwaysOnTopToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.MinimizeToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.ToolStripSeparator1 = New System.Windows.Forms.ToolStripSeparator
+        Me.LogToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.ToolStripSeparator2 = New System.Windows.Forms.ToolStripSeparator
+        Me.ResetRenewYourIpToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.ClearDnsCacheToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.ToolStripSeparator3 = New System.Windows.Forms.ToolStripSeparator
+        Me.ExitToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.HelpToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.AboutToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.LicenceToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.Timer = New System.Windows.Forms.Timer(Me._components)
         Me.TabPage = New System.Windows.Forms.TabPage
         Me.PictureBox = New System.Windows.Forms.PictureBox
@@ -248,102 +248,102 @@ Partial Public Class Main
         'MainMenu
         '
         Me.MainMenu.BackColor = System.Drawing.Color.Transparent
-        Me.MainMenu.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FourthMenuItem, Me.FirstMenuItem})
+        Me.MainMenu.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.SettingsToolStripMenuItem, Me.HelpToolStripMenuItem})
         Me.MainMenu.Location = New System.Drawing.Point(0, 0)
         Me.MainMenu.Name = LocalizedStrings.StringTable.GetString(11752)
         Me.MainMenu.Size = New System.Drawing.Size(220, 24)
         Me.MainMenu.TabIndex = 63
         Me.MainMenu.Text = LocalizedStrings.StringTable.GetString(11776)
         '
-        'FourthMenuItem
+        'SettingsToolStripMenuItem
         '
-        Me.FourthMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FifthMenuItem, Me.SeventhMenuItem, Me.FirstSeparator, Me.SixthMenuItem, Me.SecondSeparator, Me.EighthMenuItem, Me.NinthMenuItem, Me.ThirdSeparator, Me.TenthMenuItem})
-        Me.FourthMenuItem.ForeColor = System.Drawing.Color.Black
-        Me.FourthMenuItem.Image = CType(resources.GetObject(LocalizedStrings.StringTable.GetString(11800)), System.Drawing.Image)
-        Me.FourthMenuItem.Name = LocalizedStrings.StringTable.GetString(11866)
-        Me.FourthMenuItem.Size = New System.Drawing.Size(77, 20)
-        Me.FourthMenuItem.Text = LocalizedStrings.StringTable.GetString(11920)
+        Me.SettingsToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.AlwaysOnTopToolStripMenuItem, Me.MinimizeToolStripMenuItem, Me.ToolStripSeparator1, Me.LogToolStripMenuItem, Me.ToolStripSeparator2, Me.ResetRenewYourIpToolStripMenuItem, Me.ClearDnsCacheToolStripMenuItem, Me.ToolStripSeparator3, Me.ExitToolStripMenuItem})
+        Me.SettingsToolStripMenuItem.ForeColor = System.Drawing.Color.Black
+        Me.SettingsToolStripMenuItem.Image = CType(resources.GetObject(LocalizedStrings.StringTable.GetString(11800)), System.Drawing.Image)
+        Me.SettingsToolStripMenuItem.Name = LocalizedStrings.StringTable.GetString(11866)
+        Me.SettingsToolStripMenuItem.Size = New System.Drawing.Size(77, 20)
+        Me.SettingsToolStripMenuItem.Text = LocalizedStrings.StringTable.GetString(11920)
         '
-        'FifthMenuItem
+        'AlwaysOnTopToolStripMenuItem
         '
-        Me.FifthMenuItem.CheckOnClick = True
-        Me.FifthMenuItem.ForeColor = System.Drawing.Color.Black
-        Me.FifthMenuItem.Name = LocalizedStrings.StringTable.GetString(11940)
-        Me.FifthMenuItem.Size = New System.Drawing.Size(253, 22)
-        Me.FifthMenuItem.Text = LocalizedStrings.StringTable.GetString(12000)
+        Me.AlwaysOnTopToolStripMenuItem.CheckOnClick = True
+        Me.AlwaysOnTopToolStripMenuItem.ForeColor = System.Drawing.Color.Black
+        Me.AlwaysOnTopToolStripMenuItem.Name = LocalizedStrings.StringTable.GetString(11940)
+        Me.AlwaysOnTopToolStripMenuItem.Size = New System.Drawing.Size(253, 22)
+        Me.AlwaysOnTopToolStripMenuItem.Text = LocalizedStrings.StringTable.GetString(12000)
         '
-        'SeventhMenuItem
+        'MinimizeToolStripMenuItem
         '
-        Me.SeventhMenuItem.ForeColor = System.Drawing.Color.Black
-        Me.SeventhMenuItem.Name = LocalizedStrings.StringTable.GetString(12030)
-        Me.SeventhMenuItem.Size = New System.Drawing.Size(253, 22)
-        Me.SeventhMenuItem.Text = LocalizedStrings.StringTable.GetString(12084)
+        Me.MinimizeToolStripMenuItem.ForeColor = System.Drawing.Color.Black
+        Me.MinimizeToolStripMenuItem.Name = LocalizedStrings.StringTable.GetString(12030)
+        Me.MinimizeToolStripMenuItem.Size = New System.Drawing.Size(253, 22)
+        Me.MinimizeToolStripMenuItem.Text = LocalizedStrings.StringTable.GetString(12084)
         '
-        'FirstSeparator
+        'ToolStripSeparator1
         '
-        Me.FirstSeparator.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.FirstSeparator.Name = LocalizedStrings.StringTable.GetString(12104)
-        Me.FirstSeparator.Size = New System.Drawing.Size(250, 6)
+        Me.ToolStripSeparator1.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.ToolStripSeparator1.Name = LocalizedStrings.StringTable.GetString(12104)
+        Me.ToolStripSeparator1.Size = New System.Drawing.Size(250, 6)
         '
-        'SixthMenuItem
+        'LogToolStripMenuItem
         '
-        Me.SixthMenuItem.ForeColor = System.Drawing.Color.Black
-        Me.SixthMenuItem.Name = LocalizedStrings.StringTable.GetString(12146)
-        Me.SixthMenuItem.Size = New System.Drawing.Size(253, 22)
-        Me.SixthMenuItem.Text = LocalizedStrings.StringTable.GetString(12190)
+        Me.LogToolStripMenuItem.ForeColor = System.Drawing.Color.Black
+        Me.LogToolStripMenuItem.Name = LocalizedStrings.StringTable.GetString(12146)
+        Me.LogToolStripMenuItem.Size = New System.Drawing.Size(253, 22)
+        Me.LogToolStripMenuItem.Text = LocalizedStrings.StringTable.GetString(12190)
         '
-        'SecondSeparator
+        'ToolStripSeparator2
         '
-        Me.SecondSeparator.Name = LocalizedStrings.StringTable.GetString(12210)
-        Me.SecondSeparator.Size = New System.Drawing.Size(250, 6)
+        Me.ToolStripSeparator2.Name = LocalizedStrings.StringTable.GetString(12210)
+        Me.ToolStripSeparator2.Size = New System.Drawing.Size(250, 6)
         '
-        'EighthMenuItem
+        'ResetRenewYourIpToolStripMenuItem
         '
-        Me.EighthMenuItem.ForeColor = System.Drawing.Color.Black
-        Me.EighthMenuItem.Name = LocalizedStrings.StringTable.GetString(12252)
-        Me.EighthMenuItem.Size = New System.Drawing.Size(253, 22)
-        Me.EighthMenuItem.Text = LocalizedStrings.StringTable.GetString(12322)
+        Me.ResetRenewYourIpToolStripMenuItem.ForeColor = System.Drawing.Color.Black
+        Me.ResetRenewYourIpToolStripMenuItem.Name = LocalizedStrings.StringTable.GetString(12252)
+        Me.ResetRenewYourIpToolStripMenuItem.Size = New System.Drawing.Size(253, 22)
+        Me.ResetRenewYourIpToolStripMenuItem.Text = LocalizedStrings.StringTable.GetString(12322)
         '
-        'NinthMenuItem
+        'ClearDnsCacheToolStripMenuItem
         '
-        Me.NinthMenuItem.ForeColor = System.Drawing.Color.Black
-        Me.NinthMenuItem.Name = LocalizedStrings.StringTable.GetString(12390)
-        Me.NinthMenuItem.Size = New System.Drawing.Size(253, 22)
-        Me.NinthMenuItem.Text = LocalizedStrings.StringTable.GetString(12454)
+        Me.ClearDnsCacheToolStripMenuItem.ForeColor = System.Drawing.Color.Black
+        Me.ClearDnsCacheToolStripMenuItem.Name = LocalizedStrings.StringTable.GetString(12390)
+        Me.ClearDnsCacheToolStripMenuItem.Size = New System.Drawing.Size(253, 22)
+        Me.ClearDnsCacheToolStripMenuItem.Text = LocalizedStrings.StringTable.GetString(12454)
         '
-        'ThirdSeparator
+        'ToolStripSeparator3
         '
-        Me.ThirdSeparator.Name = LocalizedStrings.StringTable.GetString(12488)
-        Me.ThirdSeparator.Size = New System.Drawing.Size(250, 6)
+        Me.ToolStripSeparator3.Name = LocalizedStrings.StringTable.GetString(12488)
+        Me.ToolStripSeparator3.Size = New System.Drawing.Size(250, 6)
         '
-        'TenthMenuItem
+        'ExitToolStripMenuItem
         '
-        Me.TenthMenuItem.ForeColor = System.Drawing.Color.Black
-        Me.TenthMenuItem.Name = LocalizedStrings.StringTable.GetString(12530)
-        Me.TenthMenuItem.Size = New System.Drawing.Size(253, 22)
-        Me.TenthMenuItem.Text = LocalizedStrings.StringTable.GetString(12576)
+        Me.ExitToolStripMenuItem.ForeColor = System.Drawing.Color.Black
+        Me.ExitToolStripMenuItem.Name = LocalizedStrings.StringTable.GetString(12530)
+        Me.ExitToolStripMenuItem.Size = New System.Drawing.Size(253, 22)
+        Me.ExitToolStripMenuItem.Text = LocalizedStrings.StringTable.GetString(12576)
         '
-        'FirstMenuItem
+        'HelpToolStripMenuItem
         '
-        Me.FirstMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ThirdMenuItem, Me.SecondMenuItem})
-        Me.FirstMenuItem.Image = CType(resources.GetObject(LocalizedStrings.StringTable.GetString(12588)), System.Drawing.Image)
-        Me.FirstMenuItem.Name = LocalizedStrings.StringTable.GetString(12646)
-        Me.FirstMenuItem.Size = New System.Drawing.Size(60, 20)
-        Me.FirstMenuItem.Text = LocalizedStrings.StringTable.GetString(12692)
+        Me.HelpToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.AboutToolStripMenuItem, Me.LicenceToolStripMenuItem})
+        Me.HelpToolStripMenuItem.Image = CType(resources.GetObject(LocalizedStrings.StringTable.GetString(12588)), System.Drawing.Image)
+        Me.HelpToolStripMenuItem.Name = LocalizedStrings.StringTable.GetString(12646)
+        Me.HelpToolStripMenuItem.Size = New System.Drawing.Size(60, 20)
+        Me.HelpToolStripMenuItem.Text = LocalizedStrings.StringTable.GetString(12692)
         '
-        'ThirdMenuItem
+        'AboutToolStripMenuItem
         '
-        Me.ThirdMenuItem.ForeColor = System.Drawing.Color.Black
-        Me.ThirdMenuItem.Name = LocalizedStrings.StringTable.GetString(12704)
-        Me.ThirdMenuItem.Size = New System.Drawing.Size(132, 22)
-        Me.ThirdMenuItem.Text = LocalizedStrings.StringTable.GetString(12752)
+        Me.AboutToolStripMenuItem.ForeColor = System.Drawing.Color.Black
+        Me.AboutToolStripMenuItem.Name = LocalizedStrings.StringTable.GetString(12704)
+        Me.AboutToolStripMenuItem.Size = New System.Drawing.Size(132, 22)
+        Me.AboutToolStripMenuItem.Text = LocalizedStrings.StringTable.GetString(12752)
         '
-        'SecondMenuItem
+        'LicenceToolStripMenuItem
         '
-        Me.SecondMenuItem.ForeColor = System.Drawing.Color.Black
-        Me.SecondMenuItem.Name = LocalizedStrings.StringTable.GetString(12766)
-        Me.SecondMenuItem.Size = New System.Drawing.Size(132, 22)
-        Me.SecondMenuItem.Text = LocalizedStrings.StringTable.GetString(12818)
+        Me.LicenceToolStripMenuItem.ForeColor = System.Drawing.Color.Black
+        Me.LicenceToolStripMenuItem.Name = LocalizedStrings.StringTable.GetString(12766)
+        Me.LicenceToolStripMenuItem.Size = New System.Drawing.Size(132, 22)
+        Me.LicenceToolStripMenuItem.Text = LocalizedStrings.StringTable.GetString(12818)
         '
         'Timer
         '
@@ -915,32 +915,32 @@ Partial Public Class Main
         Me.Button2.Enabled = Me.TextBox1.Text <> ""
     End Sub
 
-    Private Sub ThirdMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ThirdMenuItem.Click
+    Private Sub AboutToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles AboutToolStripMenuItem.Click
         About.Show()
     End Sub
 
-    Private Sub SixthMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SixthMenuItem.Click
+    Private Sub LogToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles LogToolStripMenuItem.Click
         Log.Show()
     End Sub
 
-    Private Sub FifthMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles FifthMenuItem.Click
-        Me.TopMost = Me.FifthMenuItem.Checked
+    Private Sub AlwaysOnTopToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles AlwaysOnTopToolStripMenuItem.Click
+        Me.TopMost = Me.AlwaysOnTopToolStripMenuItem.Checked
     End Sub
 
-    Private Sub SeventhMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SeventhMenuItem.Click
+    Private Sub MinimizeToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MinimizeToolStripMenuItem.Click
         Me.WindowState = FormWindowState.Minimized
     End Sub
 
-    Private Sub EighthMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles EighthMenuItem.Click
+    Private Sub ResetRenewYourIpToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ResetRenewYourIpToolStripMenuItem.Click
         Shell("ipconfig /release", AppWinStyle.Hide, True)
         Shell("ipconfig /renew", AppWinStyle.Hide)
     End Sub
 
-    Private Sub NinthMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles NinthMenuItem.Click
+    Private Sub ClearDnsCacheToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ClearDnsCacheToolStripMenuItem.Click
         Shell("ipconfig /flushdns", AppWinStyle.Hide)
     End Sub
 
-    Private Sub TenthMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles TenthMenuItem.Click
+    Private Sub ExitToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ExitToolStripMenuItem.Click
         Me.Close()
     End Sub
 

@@ -16,7 +16,7 @@ Public Class MenuTests
     <Fact>
     Public Sub AboutOpensItsLinkRunsTheHandlerAndClosingItIsLogged()
         Using main As WindowsApplication1.Main = ProgramFixture.ShownMain()
-            main.ThirdMenuItem.PerformClick()
+            main.AboutToolStripMenuItem.PerformClick()
             Dim about As WindowsApplication1.About = WindowsApplication1.My.MyProject.Forms.About
             Assert.True(about.Visible)
             GetType(LinkLabel).GetMethod("OnLinkClicked", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(about.WebsiteLinkLabel, {New LinkLabelLinkClickedEventArgs(about.WebsiteLinkLabel.Links(0))})
@@ -29,7 +29,7 @@ Public Class MenuTests
     <Fact>
     Public Sub LogShowsTheLogWindow()
         Using main As WindowsApplication1.Main = ProgramFixture.ShownMain()
-            main.SixthMenuItem.PerformClick()
+            main.LogToolStripMenuItem.PerformClick()
             Assert.True(WindowsApplication1.My.MyProject.Forms.Log.Visible)
             WindowsApplication1.My.MyProject.Forms.Log.Close()
         End Using
@@ -38,9 +38,9 @@ Public Class MenuTests
     <Fact>
     Public Sub AlwaysOnTopSetsAndClearsTopMost()
         Using main As WindowsApplication1.Main = ProgramFixture.ShownMain()
-            main.FifthMenuItem.PerformClick()
+            main.AlwaysOnTopToolStripMenuItem.PerformClick()
             Assert.True(main.TopMost)
-            main.FifthMenuItem.PerformClick()
+            main.AlwaysOnTopToolStripMenuItem.PerformClick()
             Assert.False(main.TopMost)
         End Using
     End Sub
@@ -48,7 +48,7 @@ Public Class MenuTests
     <Fact>
     Public Sub MinimizeMinimizesMain()
         Using main As WindowsApplication1.Main = ProgramFixture.ShownMain()
-            main.SeventhMenuItem.PerformClick()
+            main.MinimizeToolStripMenuItem.PerformClick()
             Assert.True(ProgramFixture.PumpUntil(Function() main.WindowState = FormWindowState.Minimized))
         End Using
     End Sub
@@ -56,7 +56,7 @@ Public Class MenuTests
     <Fact>
     Public Sub ResetRenewReleasesThenRenews()
         Using main As WindowsApplication1.Main = ProgramFixture.ShownMain()
-            main.EighthMenuItem.PerformClick()
+            main.ResetRenewYourIpToolStripMenuItem.PerformClick()
             Assert.True(ProgramFixture.PumpUntil(Function() Recorded().Length = 2))
             Assert.Equal({"ipconfig /release", "ipconfig /renew"}, Recorded())
         End Using
@@ -65,7 +65,7 @@ Public Class MenuTests
     <Fact>
     Public Sub ClearDnsCacheFlushesIt()
         Using main As WindowsApplication1.Main = ProgramFixture.ShownMain()
-            main.NinthMenuItem.PerformClick()
+            main.ClearDnsCacheToolStripMenuItem.PerformClick()
             Assert.True(ProgramFixture.PumpUntil(Function() Recorded().Contains("ipconfig /flushdns")))
         End Using
     End Sub
@@ -73,7 +73,7 @@ Public Class MenuTests
     <Fact>
     Public Sub ExitClosesMain()
         Using main As WindowsApplication1.Main = ProgramFixture.ShownMain()
-            main.TenthMenuItem.PerformClick()
+            main.ExitToolStripMenuItem.PerformClick()
             Assert.True(main.IsDisposed)
         End Using
     End Sub
