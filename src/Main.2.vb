@@ -9,7 +9,7 @@ Partial Public Class Main
     ''' exception along the way, not only a network failure, ends in the Catch block, which replaces
     ''' every field with "???".
     ''' </summary>
-    Private Sub OnLookupClick(ByVal e As Object, ByVal o As System.EventArgs) Handles Button2.Click
+    Private Sub OnLookupClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button2.Click
         ' This entry is added before the request starts. A failed lookup therefore leaves two
         ' entries in the log: this one and "Timeout..". A successful one adds nothing more here.
         My.Forms.Log.LogListBox.Items.Add("Checking ip...")
@@ -25,12 +25,12 @@ Partial Public Class Main
             ' non-success HTTP status raises a WebException, which lands in the Catch block and is
             ' reported the same way as a timeout.
             Dim response As HttpWebResponse = request.GetResponse
-            Dim geu As Stream = response.GetResponseStream
-            Dim berk As System.IO.StreamReader = New StreamReader(geu)
+            Dim receiveStream As Stream = response.GetResponseStream
+            Dim readStream As System.IO.StreamReader = New StreamReader(receiveStream)
             ' The whole body is read into a single string. StreamReader assumes UTF-8 unless the
             ' body starts with a byte-order mark. _cachedText is assigned before GeoIP() is
             ' called, and every flag check below reads TextBox9 only after that call returns.
-            _cachedText = berk.ReadToEnd
+            _cachedText = readStream.ReadToEnd
             response.Close()
             ' Everything from here to the end of the Try block shares its Catch. An exception
             ' raised inside GeoIP() or while loading a resource image also shows the "Couldn't

@@ -9,10 +9,10 @@ Partial Public Class Main
     ''' service, hands the response to GeoIP(), and picks a flag image from TextBox9. If any step
     ''' throws, it logs the failure, tells the user, and resets all twelve text boxes.
     ''' </summary>
-    Private Sub HandleLookupKeyDown(ByVal e As Object, ByVal o As System.Windows.Forms.KeyEventArgs) Handles TextBox1.KeyDown
+    Private Sub HandleLookupKeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TextBox1.KeyDown
         ' Only Enter starts a lookup; every other key falls through and nothing is sent. Pressing
         ' Enter again repeats the whole request, even for the same text.
-        If o.KeyCode = Keys.Enter Then
+        If e.KeyCode = Keys.Enter Then
             ' This log entry is added before the request is sent, so it appears for every Enter
             ' press, including lookups that later fail and add the failure entry in the Catch
             ' block.
