@@ -35,8 +35,8 @@ Partial Class Main
     Friend WithEvents ClearDnsCacheToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents ExitToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents TabPage As System.Windows.Forms.TabPage
-    Friend WithEvents PictureBox As System.Windows.Forms.PictureBox
+    Friend WithEvents TabPage2 As System.Windows.Forms.TabPage
+    Friend WithEvents PictureBox2 As System.Windows.Forms.PictureBox
     Friend WithEvents GroupBox As System.Windows.Forms.GroupBox
     Friend WithEvents FirstLabel As System.Windows.Forms.Label
     Friend WithEvents FirstButton As System.Windows.Forms.Button

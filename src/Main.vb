@@ -25,8 +25,8 @@ Partial Public Class Main
         Me.AboutToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.LicenceToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.Timer = New System.Windows.Forms.Timer(Me._components)
-        Me.TabPage = New System.Windows.Forms.TabPage
-        Me.PictureBox = New System.Windows.Forms.PictureBox
+        Me.TabPage2 = New System.Windows.Forms.TabPage
+        Me.PictureBox2 = New System.Windows.Forms.PictureBox
         Me.GroupBox = New System.Windows.Forms.GroupBox
         Me.FirstLabel = New System.Windows.Forms.Label
         Me.FirstButton = New System.Windows.Forms.Button
@@ -67,8 +67,8 @@ Partial Public Class Main
         Me.TextBox1 = New System.Windows.Forms.TextBox
         Me.Label1 = New System.Windows.Forms.Label
         Me.MainMenu.SuspendLayout()
-        Me.TabPage.SuspendLayout()
-        CType(Me.PictureBox, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.TabPage2.SuspendLayout()
+        CType(Me.PictureBox2, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.GroupBox.SuspendLayout()
         Me.TabControl.SuspendLayout()
         Me.TabPage1.SuspendLayout()
@@ -349,36 +349,36 @@ Partial Public Class Main
         '
         Me.Timer.Enabled = True
         '
-        'TabPage
+        'TabPage2
         '
-        Me.TabPage.BackColor = System.Drawing.Color.White
-        Me.TabPage.Controls.Add(Me.PictureBox)
-        Me.TabPage.Controls.Add(Me.GroupBox)
-        Me.TabPage.Controls.Add(Me.ThirdLabel)
-        Me.TabPage.Controls.Add(Me.FourthLabel)
-        Me.TabPage.Controls.Add(Me.SecondButton)
-        Me.TabPage.Controls.Add(Me.SecondTextBox)
-        Me.TabPage.Controls.Add(Me.ThirdTextBox)
-        Me.TabPage.Controls.Add(Me.FifthLabel)
-        Me.TabPage.Controls.Add(Me.SixthLabel)
-        Me.TabPage.ImageIndex = 66
-        Me.TabPage.Location = New System.Drawing.Point(4, 23)
-        Me.TabPage.Name = LocalizedStrings.StringTable.GetString(12836)
-        Me.TabPage.Padding = New System.Windows.Forms.Padding(3)
-        Me.TabPage.Size = New System.Drawing.Size(212, 427)
-        Me.TabPage.TabIndex = 1
-        Me.TabPage.Text = LocalizedStrings.StringTable.GetString(12856)
+        Me.TabPage2.BackColor = System.Drawing.Color.White
+        Me.TabPage2.Controls.Add(Me.PictureBox2)
+        Me.TabPage2.Controls.Add(Me.GroupBox)
+        Me.TabPage2.Controls.Add(Me.ThirdLabel)
+        Me.TabPage2.Controls.Add(Me.FourthLabel)
+        Me.TabPage2.Controls.Add(Me.SecondButton)
+        Me.TabPage2.Controls.Add(Me.SecondTextBox)
+        Me.TabPage2.Controls.Add(Me.ThirdTextBox)
+        Me.TabPage2.Controls.Add(Me.FifthLabel)
+        Me.TabPage2.Controls.Add(Me.SixthLabel)
+        Me.TabPage2.ImageIndex = 66
+        Me.TabPage2.Location = New System.Drawing.Point(4, 23)
+        Me.TabPage2.Name = LocalizedStrings.StringTable.GetString(12836)
+        Me.TabPage2.Padding = New System.Windows.Forms.Padding(3)
+        Me.TabPage2.Size = New System.Drawing.Size(212, 427)
+        Me.TabPage2.TabIndex = 1
+        Me.TabPage2.Text = LocalizedStrings.StringTable.GetString(12856)
         '
-        'PictureBox
+        'PictureBox2
         '
-        Me.PictureBox.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.PictureBox.Image = CType(resources.GetObject(LocalizedStrings.StringTable.GetString(12880)), System.Drawing.Image)
-        Me.PictureBox.Location = New System.Drawing.Point(8, 268)
-        Me.PictureBox.Name = LocalizedStrings.StringTable.GetString(12918)
-        Me.PictureBox.Size = New System.Drawing.Size(196, 153)
-        Me.PictureBox.SizeMode = System.Windows.Forms.PictureBoxSizeMode.CenterImage
-        Me.PictureBox.TabIndex = 54
-        Me.PictureBox.TabStop = False
+        Me.PictureBox2.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.PictureBox2.Image = CType(resources.GetObject(LocalizedStrings.StringTable.GetString(12880)), System.Drawing.Image)
+        Me.PictureBox2.Location = New System.Drawing.Point(8, 268)
+        Me.PictureBox2.Name = LocalizedStrings.StringTable.GetString(12918)
+        Me.PictureBox2.Size = New System.Drawing.Size(196, 153)
+        Me.PictureBox2.SizeMode = System.Windows.Forms.PictureBoxSizeMode.CenterImage
+        Me.PictureBox2.TabIndex = 54
+        Me.PictureBox2.TabStop = False
         '
         'GroupBox
         '
@@ -510,7 +510,7 @@ Partial Public Class Main
         'TabControl
         '
         Me.TabControl.Controls.Add(Me.TabPage1)
-        Me.TabControl.Controls.Add(Me.TabPage)
+        Me.TabControl.Controls.Add(Me.TabPage2)
         Me.TabControl.Dock = System.Windows.Forms.DockStyle.Top
         Me.TabControl.ImageList = Me.ImageList
         Me.TabControl.Location = New System.Drawing.Point(0, 24)
@@ -822,9 +822,9 @@ Partial Public Class Main
         Me.Text = LocalizedStrings.StringTable.GetString(14276)
         Me.MainMenu.ResumeLayout(False)
         Me.MainMenu.PerformLayout()
-        Me.TabPage.ResumeLayout(False)
-        Me.TabPage.PerformLayout()
-        CType(Me.PictureBox, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.TabPage2.ResumeLayout(False)
+        Me.TabPage2.PerformLayout()
+        CType(Me.PictureBox2, System.ComponentModel.ISupportInitialize).EndInit()
         Me.GroupBox.ResumeLayout(False)
         Me.GroupBox.PerformLayout()
         Me.TabControl.ResumeLayout(False)

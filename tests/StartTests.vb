@@ -12,7 +12,7 @@ Public Class StartTests
             Assert.Equal({main.SettingsToolStripMenuItem, main.HelpToolStripMenuItem}, main.MainMenu.Items.Cast(Of Object)())
             Assert.Equal({main.AlwaysOnTopToolStripMenuItem, main.MinimizeToolStripMenuItem, main.ToolStripSeparator1, main.LogToolStripMenuItem, main.ToolStripSeparator2, main.ResetRenewYourIpToolStripMenuItem, main.ClearDnsCacheToolStripMenuItem, main.ToolStripSeparator3, main.ExitToolStripMenuItem}, main.SettingsToolStripMenuItem.DropDownItems.Cast(Of Object)())
             Assert.Equal({main.AboutToolStripMenuItem, main.LicenceToolStripMenuItem}, main.HelpToolStripMenuItem.DropDownItems.Cast(Of Object)())
-            Assert.Equal({main.TabPage1, main.TabPage}, main.TabControl.TabPages.Cast(Of Object)())
+            Assert.Equal({main.TabPage1, main.TabPage2}, main.TabControl.TabPages.Cast(Of Object)())
             Assert.Equal(135, main.ImageList.Images.Count)
             Assert.True(main.NotifyIcon.Visible AndAlso main.Timer.Enabled)
             Assert.NotNull(main.NotifyIcon.Icon)
