@@ -19,7 +19,7 @@ Partial Public Class Main
             ' trimming or encoding. If TextBox1 is empty, the parameter is empty. After a failure
             ' TextBox1 holds "???", so the next click sends that unless the user retypes the
             ' address.
-            Dim request As HttpWebRequest = HttpWebRequest.Create("http://www.whatismyip.com/automation/n09230945.asp?ip=" & Me.TextBox1.Text)
+            Dim request As HttpWebRequest = HttpWebRequest.Create("http://www.whatismyip.com/automation/n09230945.asp?ip=" & Me.GetTextBox1().Text)
             ' GetResponse is synchronous and runs on the UI thread, so the form stops responding
             ' until it returns or throws. HttpWebRequest waits 100 seconds by default. A
             ' non-success HTTP status raises a WebException, which lands in the Catch block and is
@@ -42,752 +42,752 @@ Partial Public Class Main
             ' including when TextBox9 is empty, PictureBox1 keeps the image from the previous
             ' lookup. Each test is an exact whole-string match, so a value with extra spaces or a
             ' longer name matches nothing.
-            If Me.TextBox9.Text = "United States" Then
-                Me.PictureBox1.Image = My.Resources.us
+            If Me.GetTextBox9().Text = "United States" Then
+                Me.GetPictureBox1().Image = My.Resources.us
             End If
-            If Me.TextBox9.Text = "Albania" Then
-                Me.PictureBox1.Image = My.Resources.al
+            If Me.GetTextBox9().Text = "Albania" Then
+                Me.GetPictureBox1().Image = My.Resources.al
             End If
-            If Me.TextBox9.Text = "Algeria" Then
-                Me.PictureBox1.Image = My.Resources.dz
+            If Me.GetTextBox9().Text = "Algeria" Then
+                Me.GetPictureBox1().Image = My.Resources.dz
             End If
-            If Me.TextBox9.Text = "American Samoa" Then
-                Me.PictureBox1.Image = My.Resources._as
+            If Me.GetTextBox9().Text = "American Samoa" Then
+                Me.GetPictureBox1().Image = My.Resources._as
             End If
-            If Me.TextBox9.Text = "Andorra" Then
-                Me.PictureBox1.Image = My.Resources.ad
+            If Me.GetTextBox9().Text = "Andorra" Then
+                Me.GetPictureBox1().Image = My.Resources.ad
             End If
-            If Me.TextBox9.Text = "Angola" Then
-                Me.PictureBox1.Image = My.Resources.ao
+            If Me.GetTextBox9().Text = "Angola" Then
+                Me.GetPictureBox1().Image = My.Resources.ao
             End If
-            If Me.TextBox9.Text = "Anguilla" Then
-                Me.PictureBox1.Image = My.Resources.ai
+            If Me.GetTextBox9().Text = "Anguilla" Then
+                Me.GetPictureBox1().Image = My.Resources.ai
             End If
-            If Me.TextBox9.Text = "Antigua and Barbuda" Then
-                Me.PictureBox1.Image = My.Resources.ag
+            If Me.GetTextBox9().Text = "Antigua and Barbuda" Then
+                Me.GetPictureBox1().Image = My.Resources.ag
             End If
-            If Me.TextBox9.Text = "Argentina" Then
-                Me.PictureBox1.Image = My.Resources.ar
+            If Me.GetTextBox9().Text = "Argentina" Then
+                Me.GetPictureBox1().Image = My.Resources.ar
             End If
-            If Me.TextBox9.Text = "Armenia" Then
-                Me.PictureBox1.Image = My.Resources.am
+            If Me.GetTextBox9().Text = "Armenia" Then
+                Me.GetPictureBox1().Image = My.Resources.am
             End If
-            If Me.TextBox9.Text = "Aruba" Then
-                Me.PictureBox1.Image = My.Resources.aw
+            If Me.GetTextBox9().Text = "Aruba" Then
+                Me.GetPictureBox1().Image = My.Resources.aw
             End If
-            If Me.TextBox9.Text = "Ascension Island" Then
-                Me.PictureBox1.Image = My.Resources.ac
+            If Me.GetTextBox9().Text = "Ascension Island" Then
+                Me.GetPictureBox1().Image = My.Resources.ac
             End If
-            If Me.TextBox9.Text = "Australia" Then
-                Me.PictureBox1.Image = My.Resources.au
+            If Me.GetTextBox9().Text = "Australia" Then
+                Me.GetPictureBox1().Image = My.Resources.au
 
             End If
-            If Me.TextBox9.Text = "Azerbaijan" Then
-                Me.PictureBox1.Image = My.Resources.az
+            If Me.GetTextBox9().Text = "Azerbaijan" Then
+                Me.GetPictureBox1().Image = My.Resources.az
             End If
-            If Me.TextBox9.Text = "Bahamas" Then
-                Me.PictureBox1.Image = My.Resources.bs
+            If Me.GetTextBox9().Text = "Bahamas" Then
+                Me.GetPictureBox1().Image = My.Resources.bs
             End If
-            If Me.TextBox9.Text = "Bahrain" Then
-                Me.PictureBox1.Image = My.Resources.bh
+            If Me.GetTextBox9().Text = "Bahrain" Then
+                Me.GetPictureBox1().Image = My.Resources.bh
             End If
-            If Me.TextBox9.Text = "Bangladesh" Then
-                Me.PictureBox1.Image = My.Resources.bd
+            If Me.GetTextBox9().Text = "Bangladesh" Then
+                Me.GetPictureBox1().Image = My.Resources.bd
             End If
-            If Me.TextBox9.Text = "Barbados" Then
-                Me.PictureBox1.Image = My.Resources.bb
+            If Me.GetTextBox9().Text = "Barbados" Then
+                Me.GetPictureBox1().Image = My.Resources.bb
             End If
-            If Me.TextBox9.Text = "Belarus" Then
-                Me.PictureBox1.Image = My.Resources.by
-            End If
-
-
-            If Me.TextBox9.Text = "Belgium" Then
-                Me.PictureBox1.Image = My.Resources.be
+            If Me.GetTextBox9().Text = "Belarus" Then
+                Me.GetPictureBox1().Image = My.Resources.by
             End If
 
 
-            If Me.TextBox9.Text = "Belize" Then
-                Me.PictureBox1.Image = My.Resources.bz
+            If Me.GetTextBox9().Text = "Belgium" Then
+                Me.GetPictureBox1().Image = My.Resources.be
             End If
-            If Me.TextBox9.Text = "Benin" Then
-                Me.PictureBox1.Image = My.Resources.bj
+
+
+            If Me.GetTextBox9().Text = "Belize" Then
+                Me.GetPictureBox1().Image = My.Resources.bz
             End If
-            If Me.TextBox9.Text = "Bermuda" Then
-                Me.PictureBox1.Image = My.Resources.bm
+            If Me.GetTextBox9().Text = "Benin" Then
+                Me.GetPictureBox1().Image = My.Resources.bj
             End If
-            If Me.TextBox9.Text = "Bhutan" Then
-                Me.PictureBox1.Image = My.Resources.bt
+            If Me.GetTextBox9().Text = "Bermuda" Then
+                Me.GetPictureBox1().Image = My.Resources.bm
             End If
-            If Me.TextBox9.Text = "Bolivia" Then
-                Me.PictureBox1.Image = My.Resources.bo
+            If Me.GetTextBox9().Text = "Bhutan" Then
+                Me.GetPictureBox1().Image = My.Resources.bt
             End If
-            If Me.TextBox9.Text = "Bosnia and Herzegovina" Then
-                Me.PictureBox1.Image = My.Resources.ba
+            If Me.GetTextBox9().Text = "Bolivia" Then
+                Me.GetPictureBox1().Image = My.Resources.bo
             End If
-            If Me.TextBox9.Text = "Botswana" Then
-                Me.PictureBox1.Image = My.Resources.bw
+            If Me.GetTextBox9().Text = "Bosnia and Herzegovina" Then
+                Me.GetPictureBox1().Image = My.Resources.ba
             End If
-            If Me.TextBox9.Text = "Brazil" Then
-                Me.PictureBox1.Image = My.Resources.br
+            If Me.GetTextBox9().Text = "Botswana" Then
+                Me.GetPictureBox1().Image = My.Resources.bw
             End If
-            If Me.TextBox9.Text = "British Indian Ocean Territory" Then
-                Me.PictureBox1.Image = My.Resources.io
+            If Me.GetTextBox9().Text = "Brazil" Then
+                Me.GetPictureBox1().Image = My.Resources.br
+            End If
+            If Me.GetTextBox9().Text = "British Indian Ocean Territory" Then
+                Me.GetPictureBox1().Image = My.Resources.io
             End If
             ' "Brunei Darussalam" and the "Brunei" test below are separate entries. There is no
             ' prefix matching, so each name matches only its own full text.
-            If Me.TextBox9.Text = "Brunei Darussalam" Then
-                Me.PictureBox1.Image = My.Resources.bn
+            If Me.GetTextBox9().Text = "Brunei Darussalam" Then
+                Me.GetPictureBox1().Image = My.Resources.bn
             End If
-            If Me.TextBox9.Text = "Brunei" Then
-                Me.PictureBox1.Image = My.Resources.bn
+            If Me.GetTextBox9().Text = "Brunei" Then
+                Me.GetPictureBox1().Image = My.Resources.bn
             End If
-            If Me.TextBox9.Text = "Bulgaria" Then
-                Me.PictureBox1.Image = My.Resources.bg
+            If Me.GetTextBox9().Text = "Bulgaria" Then
+                Me.GetPictureBox1().Image = My.Resources.bg
             End If
-            If Me.TextBox9.Text = "Burkina Faso" Then
-                Me.PictureBox1.Image = My.Resources.bf
+            If Me.GetTextBox9().Text = "Burkina Faso" Then
+                Me.GetPictureBox1().Image = My.Resources.bf
             End If
-            If Me.TextBox9.Text = "Burundi" Then
-                Me.PictureBox1.Image = My.Resources.bi
+            If Me.GetTextBox9().Text = "Burundi" Then
+                Me.GetPictureBox1().Image = My.Resources.bi
             End If
-            If Me.TextBox9.Text = "Cambodia" Then
-                Me.PictureBox1.Image = My.Resources.kh
+            If Me.GetTextBox9().Text = "Cambodia" Then
+                Me.GetPictureBox1().Image = My.Resources.kh
             End If
-            If Me.TextBox9.Text = "Cameroon" Then
-                Me.PictureBox1.Image = My.Resources.cm
+            If Me.GetTextBox9().Text = "Cameroon" Then
+                Me.GetPictureBox1().Image = My.Resources.cm
             End If
-            If Me.TextBox9.Text = "Canada" Then
-                Me.PictureBox1.Image = My.Resources.ca
+            If Me.GetTextBox9().Text = "Canada" Then
+                Me.GetPictureBox1().Image = My.Resources.ca
             End If
-            If Me.TextBox9.Text = "Cape Verde" Then
-                Me.PictureBox1.Image = My.Resources.cv
+            If Me.GetTextBox9().Text = "Cape Verde" Then
+                Me.GetPictureBox1().Image = My.Resources.cv
 
             End If
-            If Me.TextBox9.Text = "Cayman Islands" Then
-                Me.PictureBox1.Image = My.Resources.ky
+            If Me.GetTextBox9().Text = "Cayman Islands" Then
+                Me.GetPictureBox1().Image = My.Resources.ky
             End If
-            If Me.TextBox9.Text = "Central African Republic" Then
-                Me.PictureBox1.Image = My.Resources.cf
+            If Me.GetTextBox9().Text = "Central African Republic" Then
+                Me.GetPictureBox1().Image = My.Resources.cf
             End If
-            If Me.TextBox9.Text = "Chad" Then
-                Me.PictureBox1.Image = My.Resources.td
+            If Me.GetTextBox9().Text = "Chad" Then
+                Me.GetPictureBox1().Image = My.Resources.td
             End If
-            If Me.TextBox9.Text = "Chile" Then
-                Me.PictureBox1.Image = My.Resources.cl
+            If Me.GetTextBox9().Text = "Chile" Then
+                Me.GetPictureBox1().Image = My.Resources.cl
             End If
-            If Me.TextBox9.Text = "China" Then
-                Me.PictureBox1.Image = My.Resources.cn
+            If Me.GetTextBox9().Text = "China" Then
+                Me.GetPictureBox1().Image = My.Resources.cn
             End If
             ' This text and the next one are written in capitals. Under the default Option Compare
             ' Binary they match only text with exactly that casing.
-            If Me.TextBox9.Text = "COCOS (KEELING) ISLANDS" Then
-                Me.PictureBox1.Image = My.Resources.cc
+            If Me.GetTextBox9().Text = "COCOS (KEELING) ISLANDS" Then
+                Me.GetPictureBox1().Image = My.Resources.cc
             End If
-            If Me.TextBox9.Text = "COLOMBIA" Then
-                Me.PictureBox1.Image = My.Resources.co
+            If Me.GetTextBox9().Text = "COLOMBIA" Then
+                Me.GetPictureBox1().Image = My.Resources.co
             End If
-            If Me.TextBox9.Text = "Comoros" Then
-                Me.PictureBox1.Image = My.Resources.km
+            If Me.GetTextBox9().Text = "Comoros" Then
+                Me.GetPictureBox1().Image = My.Resources.km
             End If
             ' "Congo" is tested again in the next block, so for that text this assignment is
             ' always replaced. "Republic of the Congo" and "Democratic Republic of the Congo" are
             ' different strings and never reach these two tests.
-            If Me.TextBox9.Text = "Congo" Then
-                Me.PictureBox1.Image = My.Resources.cg
+            If Me.GetTextBox9().Text = "Congo" Then
+                Me.GetPictureBox1().Image = My.Resources.cg
             End If
             ' This second "Congo" test runs after the one above, so its resource is what stays in
             ' PictureBox1 for that text.
-            If Me.TextBox9.Text = "Congo" Then
-                Me.PictureBox1.Image = My.Resources.cg
+            If Me.GetTextBox9().Text = "Congo" Then
+                Me.GetPictureBox1().Image = My.Resources.cg
             End If
-            If Me.TextBox9.Text = "Cook Islands" Then
-                Me.PictureBox1.Image = My.Resources.ck
+            If Me.GetTextBox9().Text = "Cook Islands" Then
+                Me.GetPictureBox1().Image = My.Resources.ck
             End If
-            If Me.TextBox9.Text = "Costa Rica" Then
-                Me.PictureBox1.Image = My.Resources.cr
+            If Me.GetTextBox9().Text = "Costa Rica" Then
+                Me.GetPictureBox1().Image = My.Resources.cr
             End If
-            If Me.TextBox9.Text = "Croatia" Then
-                Me.PictureBox1.Image = My.Resources.hr
+            If Me.GetTextBox9().Text = "Croatia" Then
+                Me.GetPictureBox1().Image = My.Resources.hr
             End If
-            If Me.TextBox9.Text = "Cuba" Then
-                Me.PictureBox1.Image = My.Resources.cu
+            If Me.GetTextBox9().Text = "Cuba" Then
+                Me.GetPictureBox1().Image = My.Resources.cu
             End If
-            If Me.TextBox9.Text = "Cyprus" Then
-                Me.PictureBox1.Image = My.Resources.cy
+            If Me.GetTextBox9().Text = "Cyprus" Then
+                Me.GetPictureBox1().Image = My.Resources.cy
             End If
-            If Me.TextBox9.Text = "Czech Republic" Then
-                Me.PictureBox1.Image = My.Resources.cz
+            If Me.GetTextBox9().Text = "Czech Republic" Then
+                Me.GetPictureBox1().Image = My.Resources.cz
             End If
-            If Me.TextBox9.Text = "Estonia" Then
-                Me.PictureBox1.Image = My.Resources.ee
+            If Me.GetTextBox9().Text = "Estonia" Then
+                Me.GetPictureBox1().Image = My.Resources.ee
             End If
             ' The text contains an accented character and an apostrophe, and it matches only if
             ' TextBox9 holds exactly the same characters. A plain "e" or a typographic apostrophe
             ' will not match.
-            If Me.TextBox9.Text = "Côte d'Ivoire (Ivory Coast)" Then
-                Me.PictureBox1.Image = My.Resources.ci
+            If Me.GetTextBox9().Text = "Côte d'Ivoire (Ivory Coast)" Then
+                Me.GetPictureBox1().Image = My.Resources.ci
             End If
-            If Me.TextBox9.Text = "Denmark" Then
-                Me.PictureBox1.Image = My.Resources.dk
+            If Me.GetTextBox9().Text = "Denmark" Then
+                Me.GetPictureBox1().Image = My.Resources.dk
             End If
-            If Me.TextBox9.Text = "Democratic Republic of the Congo" Then
-                Me.PictureBox1.Image = My.Resources.cd
+            If Me.GetTextBox9().Text = "Democratic Republic of the Congo" Then
+                Me.GetPictureBox1().Image = My.Resources.cd
             End If
-            If Me.TextBox9.Text = "Ecuador" Then
-                Me.PictureBox1.Image = My.Resources.ec
+            If Me.GetTextBox9().Text = "Ecuador" Then
+                Me.GetPictureBox1().Image = My.Resources.ec
             End If
-            If Me.TextBox9.Text = "Egypt" Then
-                Me.PictureBox1.Image = My.Resources.eg
+            If Me.GetTextBox9().Text = "Egypt" Then
+                Me.GetPictureBox1().Image = My.Resources.eg
             End If
-            If Me.TextBox9.Text = "Equatorial Guinea" Then
-                Me.PictureBox1.Image = My.Resources.gq
+            If Me.GetTextBox9().Text = "Equatorial Guinea" Then
+                Me.GetPictureBox1().Image = My.Resources.gq
             End If
-            If Me.TextBox9.Text = "Eritrea" Then
-                Me.PictureBox1.Image = My.Resources.er
+            If Me.GetTextBox9().Text = "Eritrea" Then
+                Me.GetPictureBox1().Image = My.Resources.er
             End If
-            If Me.TextBox9.Text = "Ethiopia" Then
-                Me.PictureBox1.Image = My.Resources.et
+            If Me.GetTextBox9().Text = "Ethiopia" Then
+                Me.GetPictureBox1().Image = My.Resources.et
             End If
-            If Me.TextBox9.Text = "Faroe Islands" Then
-                Me.PictureBox1.Image = My.Resources.fo
+            If Me.GetTextBox9().Text = "Faroe Islands" Then
+                Me.GetPictureBox1().Image = My.Resources.fo
             End If
-            If Me.TextBox9.Text = "Falkland Islands" Then
-                Me.PictureBox1.Image = My.Resources.fk
+            If Me.GetTextBox9().Text = "Falkland Islands" Then
+                Me.GetPictureBox1().Image = My.Resources.fk
             End If
-            If Me.TextBox9.Text = "Federated States of Micronesia" Then
-                Me.PictureBox1.Image = My.Resources.fm
+            If Me.GetTextBox9().Text = "Federated States of Micronesia" Then
+                Me.GetPictureBox1().Image = My.Resources.fm
             End If
-            If Me.TextBox9.Text = "Fiji" Then
-                Me.PictureBox1.Image = My.Resources.fj
+            If Me.GetTextBox9().Text = "Fiji" Then
+                Me.GetPictureBox1().Image = My.Resources.fj
             End If
-            If Me.TextBox9.Text = "Finland" Then
-                Me.PictureBox1.Image = My.Resources.fi
+            If Me.GetTextBox9().Text = "Finland" Then
+                Me.GetPictureBox1().Image = My.Resources.fi
             End If
-            If Me.TextBox9.Text = "France" Then
-                Me.PictureBox1.Image = My.Resources.fr
+            If Me.GetTextBox9().Text = "France" Then
+                Me.GetPictureBox1().Image = My.Resources.fr
             End If
-            If Me.TextBox9.Text = "French Guiana" Then
-                Me.PictureBox1.Image = My.Resources.gf
+            If Me.GetTextBox9().Text = "French Guiana" Then
+                Me.GetPictureBox1().Image = My.Resources.gf
             End If
-            If Me.TextBox9.Text = "French Polynesia" Then
-                Me.PictureBox1.Image = My.Resources.pf
+            If Me.GetTextBox9().Text = "French Polynesia" Then
+                Me.GetPictureBox1().Image = My.Resources.pf
             End If
-            If Me.TextBox9.Text = "FYROM" Then
-                Me.PictureBox1.Image = My.Resources.mk
+            If Me.GetTextBox9().Text = "FYROM" Then
+                Me.GetPictureBox1().Image = My.Resources.mk
             End If
-            If Me.TextBox9.Text = "Gabon" Then
-                Me.PictureBox1.Image = My.Resources.ga
+            If Me.GetTextBox9().Text = "Gabon" Then
+                Me.GetPictureBox1().Image = My.Resources.ga
             End If
-            If Me.TextBox9.Text = "Gambia" Then
-                Me.PictureBox1.Image = My.Resources.gm
+            If Me.GetTextBox9().Text = "Gambia" Then
+                Me.GetPictureBox1().Image = My.Resources.gm
             End If
-            If Me.TextBox9.Text = "Georgia" Then
-                Me.PictureBox1.Image = My.Resources.ge
+            If Me.GetTextBox9().Text = "Georgia" Then
+                Me.GetPictureBox1().Image = My.Resources.ge
             End If
-            If Me.TextBox9.Text = "Germany" Then
-                Me.PictureBox1.Image = My.Resources.de
+            If Me.GetTextBox9().Text = "Germany" Then
+                Me.GetPictureBox1().Image = My.Resources.de
 
             End If
-            If Me.TextBox9.Text = "Ghana" Then
-                Me.PictureBox1.Image = My.Resources.gh
+            If Me.GetTextBox9().Text = "Ghana" Then
+                Me.GetPictureBox1().Image = My.Resources.gh
 
             End If
-            If Me.TextBox9.Text = "Gibraltar" Then
-                Me.PictureBox1.Image = My.Resources.gi
+            If Me.GetTextBox9().Text = "Gibraltar" Then
+                Me.GetPictureBox1().Image = My.Resources.gi
             End If
-            If Me.TextBox9.Text = "Greece" Then
-                Me.PictureBox1.Image = My.Resources.gr
+            If Me.GetTextBox9().Text = "Greece" Then
+                Me.GetPictureBox1().Image = My.Resources.gr
             End If
-            If Me.TextBox9.Text = "Greenland" Then
-                Me.PictureBox1.Image = My.Resources.gl
+            If Me.GetTextBox9().Text = "Greenland" Then
+                Me.GetPictureBox1().Image = My.Resources.gl
             End If
-            If Me.TextBox9.Text = "Grenada" Then
-                Me.PictureBox1.Image = My.Resources.gd
+            If Me.GetTextBox9().Text = "Grenada" Then
+                Me.GetPictureBox1().Image = My.Resources.gd
             End If
-            If Me.TextBox9.Text = "Guadeloupe" Then
-                Me.PictureBox1.Image = My.Resources.gp
+            If Me.GetTextBox9().Text = "Guadeloupe" Then
+                Me.GetPictureBox1().Image = My.Resources.gp
             End If
-            If Me.TextBox9.Text = "Guam" Then
-                Me.PictureBox1.Image = My.Resources.gu
+            If Me.GetTextBox9().Text = "Guam" Then
+                Me.GetPictureBox1().Image = My.Resources.gu
             End If
-            If Me.TextBox9.Text = "Guatemala" Then
-                Me.PictureBox1.Image = My.Resources.gt
+            If Me.GetTextBox9().Text = "Guatemala" Then
+                Me.GetPictureBox1().Image = My.Resources.gt
             End If
-            If Me.TextBox9.Text = "Guinea" Then
-                Me.PictureBox1.Image = My.Resources.gn
+            If Me.GetTextBox9().Text = "Guinea" Then
+                Me.GetPictureBox1().Image = My.Resources.gn
             End If
-            If Me.TextBox9.Text = "Guyana" Then
-                Me.PictureBox1.Image = My.Resources.gy
+            If Me.GetTextBox9().Text = "Guyana" Then
+                Me.GetPictureBox1().Image = My.Resources.gy
             End If
-            If Me.TextBox9.Text = "Haiti" Then
-                Me.PictureBox1.Image = My.Resources.ht
-            End If
-
-            If Me.TextBox9.Text = "Honduras" Then
-                Me.PictureBox1.Image = My.Resources.hn
-            End If
-            If Me.TextBox9.Text = "Hungary" Then
-                Me.PictureBox1.Image = My.Resources.hu
+            If Me.GetTextBox9().Text = "Haiti" Then
+                Me.GetPictureBox1().Image = My.Resources.ht
             End If
 
-            If Me.TextBox9.Text = "Iceland" Then
-                Me.PictureBox1.Image = My.Resources._is
+            If Me.GetTextBox9().Text = "Honduras" Then
+                Me.GetPictureBox1().Image = My.Resources.hn
             End If
-            If Me.TextBox9.Text = "India" Then
-                Me.PictureBox1.Image = My.Resources._in
-            End If
-            If Me.TextBox9.Text = "Indonesia" Then
-                Me.PictureBox1.Image = My.Resources.id
-
-            End If
-            If Me.TextBox9.Text = "Iran" Then
-                Me.PictureBox1.Image = My.Resources.ir
-            End If
-            If Me.TextBox9.Text = "Iraq" Then
-                Me.PictureBox1.Image = My.Resources.iq
-            End If
-            If Me.TextBox9.Text = "Ireland" Then
-                Me.PictureBox1.Image = My.Resources.ie
-            End If
-            If Me.TextBox9.Text = "Israel" Then
-                Me.PictureBox1.Image = My.Resources.il
-            End If
-            If Me.TextBox9.Text = "Italy" Then
-                Me.PictureBox1.Image = My.Resources.it
-            End If
-            If Me.TextBox9.Text = "Jamaica" Then
-                Me.PictureBox1.Image = My.Resources.jm
-            End If
-            If Me.TextBox9.Text = "Japan" Then
-                Me.PictureBox1.Image = My.Resources.jp
-
-            End If
-            If Me.TextBox9.Text = "Jordan" Then
-                Me.PictureBox1.Image = My.Resources.jo
-            End If
-            If Me.TextBox9.Text = "Kazakhstan" Then
-                Me.PictureBox1.Image = My.Resources.kz
-            End If
-            If Me.TextBox9.Text = "Kenya" Then
-                Me.PictureBox1.Image = My.Resources.ke
-
-            End If
-            If Me.TextBox9.Text = "Kiribati" Then
-                Me.PictureBox1.Image = My.Resources.ki
-            End If
-            If Me.TextBox9.Text = "Kosovo" Then
-                Me.PictureBox1.Image = My.Resources.xk
-            End If
-            If Me.TextBox9.Text = "Kuwait" Then
-                Me.PictureBox1.Image = My.Resources.kw
-            End If
-            If Me.TextBox9.Text = "Kyrgyzstan" Then
-                Me.PictureBox1.Image = My.Resources.kg
-            End If
-            If Me.TextBox9.Text = "Laos" Then
-                Me.PictureBox1.Image = My.Resources.la
-            End If
-            If Me.TextBox9.Text = "Latvia" Then
-                Me.PictureBox1.Image = My.Resources.lv
-            End If
-            If Me.TextBox9.Text = "Lebanon" Then
-                Me.PictureBox1.Image = My.Resources.lb
-            End If
-            If Me.TextBox9.Text = "Lesotho" Then
-                Me.PictureBox1.Image = My.Resources.ls
-            End If
-            If Me.TextBox9.Text = "Liberia" Then
-                Me.PictureBox1.Image = My.Resources.lr
+            If Me.GetTextBox9().Text = "Hungary" Then
+                Me.GetPictureBox1().Image = My.Resources.hu
             End If
 
-            If Me.TextBox9.Text = "Liechtenstein" Then
-                Me.PictureBox1.Image = My.Resources.li
+            If Me.GetTextBox9().Text = "Iceland" Then
+                Me.GetPictureBox1().Image = My.Resources._is
             End If
-            If Me.TextBox9.Text = "Lithuania" Then
-                Me.PictureBox1.Image = My.Resources.lt
+            If Me.GetTextBox9().Text = "India" Then
+                Me.GetPictureBox1().Image = My.Resources._in
             End If
-            If Me.TextBox9.Text = "Luxembourg" Then
-                Me.PictureBox1.Image = My.Resources.lu
+            If Me.GetTextBox9().Text = "Indonesia" Then
+                Me.GetPictureBox1().Image = My.Resources.id
+
             End If
-            If Me.TextBox9.Text = "Macau" Then
-                Me.PictureBox1.Image = My.Resources.mo
+            If Me.GetTextBox9().Text = "Iran" Then
+                Me.GetPictureBox1().Image = My.Resources.ir
             End If
-            If Me.TextBox9.Text = "Macedonia" Then
-                Me.PictureBox1.Image = My.Resources.mk
+            If Me.GetTextBox9().Text = "Iraq" Then
+                Me.GetPictureBox1().Image = My.Resources.iq
             End If
-            If Me.TextBox9.Text = "Madagascar" Then
-                Me.PictureBox1.Image = My.Resources.mg
+            If Me.GetTextBox9().Text = "Ireland" Then
+                Me.GetPictureBox1().Image = My.Resources.ie
             End If
-            If Me.TextBox9.Text = "Malawi" Then
-                Me.PictureBox1.Image = My.Resources.mw
+            If Me.GetTextBox9().Text = "Israel" Then
+                Me.GetPictureBox1().Image = My.Resources.il
             End If
-            If Me.TextBox9.Text = "Malaysia" Then
-                Me.PictureBox1.Image = My.Resources.my
+            If Me.GetTextBox9().Text = "Italy" Then
+                Me.GetPictureBox1().Image = My.Resources.it
             End If
-            If Me.TextBox9.Text = "Mali" Then
-                Me.PictureBox1.Image = My.Resources.ml
+            If Me.GetTextBox9().Text = "Jamaica" Then
+                Me.GetPictureBox1().Image = My.Resources.jm
             End If
-            If Me.TextBox9.Text = "Malta" Then
-                Me.PictureBox1.Image = My.Resources.mt
+            If Me.GetTextBox9().Text = "Japan" Then
+                Me.GetPictureBox1().Image = My.Resources.jp
+
             End If
-            If Me.TextBox9.Text = "Marshall Islands" Then
-                Me.PictureBox1.Image = My.Resources.mh
+            If Me.GetTextBox9().Text = "Jordan" Then
+                Me.GetPictureBox1().Image = My.Resources.jo
             End If
-            If Me.TextBox9.Text = "Martinique" Then
-                Me.PictureBox1.Image = My.Resources.mq
+            If Me.GetTextBox9().Text = "Kazakhstan" Then
+                Me.GetPictureBox1().Image = My.Resources.kz
             End If
-            If Me.TextBox9.Text = "Mauritania" Then
-                Me.PictureBox1.Image = My.Resources.mr
+            If Me.GetTextBox9().Text = "Kenya" Then
+                Me.GetPictureBox1().Image = My.Resources.ke
+
             End If
-            If Me.TextBox9.Text = "Mauritius" Then
-                Me.PictureBox1.Image = My.Resources.mu
+            If Me.GetTextBox9().Text = "Kiribati" Then
+                Me.GetPictureBox1().Image = My.Resources.ki
             End If
-            If Me.TextBox9.Text = "Mayotte" Then
-                Me.PictureBox1.Image = My.Resources.yt
+            If Me.GetTextBox9().Text = "Kosovo" Then
+                Me.GetPictureBox1().Image = My.Resources.xk
             End If
-            If Me.TextBox9.Text = "Mexico" Then
-                Me.PictureBox1.Image = My.Resources.mx
+            If Me.GetTextBox9().Text = "Kuwait" Then
+                Me.GetPictureBox1().Image = My.Resources.kw
+            End If
+            If Me.GetTextBox9().Text = "Kyrgyzstan" Then
+                Me.GetPictureBox1().Image = My.Resources.kg
+            End If
+            If Me.GetTextBox9().Text = "Laos" Then
+                Me.GetPictureBox1().Image = My.Resources.la
+            End If
+            If Me.GetTextBox9().Text = "Latvia" Then
+                Me.GetPictureBox1().Image = My.Resources.lv
+            End If
+            If Me.GetTextBox9().Text = "Lebanon" Then
+                Me.GetPictureBox1().Image = My.Resources.lb
+            End If
+            If Me.GetTextBox9().Text = "Lesotho" Then
+                Me.GetPictureBox1().Image = My.Resources.ls
+            End If
+            If Me.GetTextBox9().Text = "Liberia" Then
+                Me.GetPictureBox1().Image = My.Resources.lr
             End If
 
-            If Me.TextBox9.Text = "Moldova" Then
-                Me.PictureBox1.Image = My.Resources.md
+            If Me.GetTextBox9().Text = "Liechtenstein" Then
+                Me.GetPictureBox1().Image = My.Resources.li
             End If
-            If Me.TextBox9.Text = "Monaco" Then
-                Me.PictureBox1.Image = My.Resources.mc
+            If Me.GetTextBox9().Text = "Lithuania" Then
+                Me.GetPictureBox1().Image = My.Resources.lt
             End If
-            If Me.TextBox9.Text = "Mongolia" Then
-                Me.PictureBox1.Image = My.Resources.mn
+            If Me.GetTextBox9().Text = "Luxembourg" Then
+                Me.GetPictureBox1().Image = My.Resources.lu
             End If
-            If Me.TextBox9.Text = "Montenegro" Then
-                Me.PictureBox1.Image = My.Resources._me
+            If Me.GetTextBox9().Text = "Macau" Then
+                Me.GetPictureBox1().Image = My.Resources.mo
             End If
-            If Me.TextBox9.Text = "Morocco" Then
-                Me.PictureBox1.Image = My.Resources.ma
+            If Me.GetTextBox9().Text = "Macedonia" Then
+                Me.GetPictureBox1().Image = My.Resources.mk
             End If
-            If Me.TextBox9.Text = "Mozambique" Then
-                Me.PictureBox1.Image = My.Resources.mz
+            If Me.GetTextBox9().Text = "Madagascar" Then
+                Me.GetPictureBox1().Image = My.Resources.mg
             End If
-            If Me.TextBox9.Text = "Myanmar" Then
-                Me.PictureBox1.Image = My.Resources.mm
+            If Me.GetTextBox9().Text = "Malawi" Then
+                Me.GetPictureBox1().Image = My.Resources.mw
             End If
-            If Me.TextBox9.Text = "Namibia" Then
-                Me.PictureBox1.Image = My.Resources.na
+            If Me.GetTextBox9().Text = "Malaysia" Then
+                Me.GetPictureBox1().Image = My.Resources.my
             End If
-            If Me.TextBox9.Text = "Nauru" Then
-                Me.PictureBox1.Image = My.Resources.nr
+            If Me.GetTextBox9().Text = "Mali" Then
+                Me.GetPictureBox1().Image = My.Resources.ml
             End If
-            If Me.TextBox9.Text = "Nepal" Then
-                Me.PictureBox1.Image = My.Resources.np
+            If Me.GetTextBox9().Text = "Malta" Then
+                Me.GetPictureBox1().Image = My.Resources.mt
             End If
-            If Me.TextBox9.Text = "Netherlands" Then
-                Me.PictureBox1.Image = My.Resources.nl
+            If Me.GetTextBox9().Text = "Marshall Islands" Then
+                Me.GetPictureBox1().Image = My.Resources.mh
             End If
-            If Me.TextBox9.Text = "Netherlands Antilles" Then
-                Me.PictureBox1.Image = My.Resources.an
+            If Me.GetTextBox9().Text = "Martinique" Then
+                Me.GetPictureBox1().Image = My.Resources.mq
             End If
-            If Me.TextBox9.Text = "New Caledonia" Then
-                Me.PictureBox1.Image = My.Resources.nc
+            If Me.GetTextBox9().Text = "Mauritania" Then
+                Me.GetPictureBox1().Image = My.Resources.mr
             End If
-            If Me.TextBox9.Text = "New Zealand" Then
-                Me.PictureBox1.Image = My.Resources.nz
+            If Me.GetTextBox9().Text = "Mauritius" Then
+                Me.GetPictureBox1().Image = My.Resources.mu
             End If
-            If Me.TextBox9.Text = "Nicaragua" Then
-                Me.PictureBox1.Image = My.Resources.ni
+            If Me.GetTextBox9().Text = "Mayotte" Then
+                Me.GetPictureBox1().Image = My.Resources.yt
             End If
-            If Me.TextBox9.Text = "Niger" Then
-                Me.PictureBox1.Image = My.Resources.ne
-            End If
-
-            If Me.TextBox9.Text = "Nigeria" Then
-                Me.PictureBox1.Image = My.Resources.ng
-            End If
-            If Me.TextBox9.Text = "Niue" Then
-                Me.PictureBox1.Image = My.Resources.nu
-            End If
-            If Me.TextBox9.Text = "Norway" Then
-                Me.PictureBox1.Image = My.Resources.no
-            End If
-            If Me.TextBox9.Text = "Oman" Then
-                Me.PictureBox1.Image = My.Resources.om
-            End If
-            If Me.TextBox9.Text = "Pakistan" Then
-                Me.PictureBox1.Image = My.Resources.pk
-            End If
-            If Me.TextBox9.Text = "Palau" Then
-                Me.PictureBox1.Image = My.Resources.pw
-            End If
-            If Me.TextBox9.Text = "Panama" Then
-                Me.PictureBox1.Image = My.Resources.pa
-            End If
-            If Me.TextBox9.Text = "Papua New Guinea" Then
-                Me.PictureBox1.Image = My.Resources.pg
-            End If
-            If Me.TextBox9.Text = "Paraguay" Then
-                Me.PictureBox1.Image = My.Resources.py
-            End If
-            If Me.TextBox9.Text = "Peru" Then
-                Me.PictureBox1.Image = My.Resources.pe
-            End If
-            If Me.TextBox9.Text = "Philippines" Then
-                Me.PictureBox1.Image = My.Resources.ph
-            End If
-            If Me.TextBox9.Text = "Poland" Then
-                Me.PictureBox1.Image = My.Resources.pl
+            If Me.GetTextBox9().Text = "Mexico" Then
+                Me.GetPictureBox1().Image = My.Resources.mx
             End If
 
-            If Me.TextBox9.Text = "Portugal" Then
-                Me.PictureBox1.Image = My.Resources.pt
+            If Me.GetTextBox9().Text = "Moldova" Then
+                Me.GetPictureBox1().Image = My.Resources.md
+            End If
+            If Me.GetTextBox9().Text = "Monaco" Then
+                Me.GetPictureBox1().Image = My.Resources.mc
+            End If
+            If Me.GetTextBox9().Text = "Mongolia" Then
+                Me.GetPictureBox1().Image = My.Resources.mn
+            End If
+            If Me.GetTextBox9().Text = "Montenegro" Then
+                Me.GetPictureBox1().Image = My.Resources._me
+            End If
+            If Me.GetTextBox9().Text = "Morocco" Then
+                Me.GetPictureBox1().Image = My.Resources.ma
+            End If
+            If Me.GetTextBox9().Text = "Mozambique" Then
+                Me.GetPictureBox1().Image = My.Resources.mz
+            End If
+            If Me.GetTextBox9().Text = "Myanmar" Then
+                Me.GetPictureBox1().Image = My.Resources.mm
+            End If
+            If Me.GetTextBox9().Text = "Namibia" Then
+                Me.GetPictureBox1().Image = My.Resources.na
+            End If
+            If Me.GetTextBox9().Text = "Nauru" Then
+                Me.GetPictureBox1().Image = My.Resources.nr
+            End If
+            If Me.GetTextBox9().Text = "Nepal" Then
+                Me.GetPictureBox1().Image = My.Resources.np
+            End If
+            If Me.GetTextBox9().Text = "Netherlands" Then
+                Me.GetPictureBox1().Image = My.Resources.nl
+            End If
+            If Me.GetTextBox9().Text = "Netherlands Antilles" Then
+                Me.GetPictureBox1().Image = My.Resources.an
+            End If
+            If Me.GetTextBox9().Text = "New Caledonia" Then
+                Me.GetPictureBox1().Image = My.Resources.nc
+            End If
+            If Me.GetTextBox9().Text = "New Zealand" Then
+                Me.GetPictureBox1().Image = My.Resources.nz
+            End If
+            If Me.GetTextBox9().Text = "Nicaragua" Then
+                Me.GetPictureBox1().Image = My.Resources.ni
+            End If
+            If Me.GetTextBox9().Text = "Niger" Then
+                Me.GetPictureBox1().Image = My.Resources.ne
+            End If
+
+            If Me.GetTextBox9().Text = "Nigeria" Then
+                Me.GetPictureBox1().Image = My.Resources.ng
+            End If
+            If Me.GetTextBox9().Text = "Niue" Then
+                Me.GetPictureBox1().Image = My.Resources.nu
+            End If
+            If Me.GetTextBox9().Text = "Norway" Then
+                Me.GetPictureBox1().Image = My.Resources.no
+            End If
+            If Me.GetTextBox9().Text = "Oman" Then
+                Me.GetPictureBox1().Image = My.Resources.om
+            End If
+            If Me.GetTextBox9().Text = "Pakistan" Then
+                Me.GetPictureBox1().Image = My.Resources.pk
+            End If
+            If Me.GetTextBox9().Text = "Palau" Then
+                Me.GetPictureBox1().Image = My.Resources.pw
+            End If
+            If Me.GetTextBox9().Text = "Panama" Then
+                Me.GetPictureBox1().Image = My.Resources.pa
+            End If
+            If Me.GetTextBox9().Text = "Papua New Guinea" Then
+                Me.GetPictureBox1().Image = My.Resources.pg
+            End If
+            If Me.GetTextBox9().Text = "Paraguay" Then
+                Me.GetPictureBox1().Image = My.Resources.py
+            End If
+            If Me.GetTextBox9().Text = "Peru" Then
+                Me.GetPictureBox1().Image = My.Resources.pe
+            End If
+            If Me.GetTextBox9().Text = "Philippines" Then
+                Me.GetPictureBox1().Image = My.Resources.ph
+            End If
+            If Me.GetTextBox9().Text = "Poland" Then
+                Me.GetPictureBox1().Image = My.Resources.pl
+            End If
+
+            If Me.GetTextBox9().Text = "Portugal" Then
+                Me.GetPictureBox1().Image = My.Resources.pt
             End If
 
             ' This matches only this exact spelling. Any other spelling of the name falls through,
             ' and the previous image stays.
-            If Me.TextBox9.Text = "Puerto Rico" Then
-                Me.PictureBox1.Image = My.Resources.pr
+            If Me.GetTextBox9().Text = "Puerto Rico" Then
+                Me.GetPictureBox1().Image = My.Resources.pr
             End If
-            If Me.TextBox9.Text = "Qatar" Then
-                Me.PictureBox1.Image = My.Resources.qa
+            If Me.GetTextBox9().Text = "Qatar" Then
+                Me.GetPictureBox1().Image = My.Resources.qa
             End If
-            If Me.TextBox9.Text = "Republic of the Congo" Then
-                Me.PictureBox1.Image = My.Resources.cg
-            End If
-
-            If Me.TextBox9.Text = "Romania" Then
-                Me.PictureBox1.Image = My.Resources.ro
+            If Me.GetTextBox9().Text = "Republic of the Congo" Then
+                Me.GetPictureBox1().Image = My.Resources.cg
             End If
 
-            If Me.TextBox9.Text = "Russia" Then
-                Me.PictureBox1.Image = My.Resources.ru
+            If Me.GetTextBox9().Text = "Romania" Then
+                Me.GetPictureBox1().Image = My.Resources.ro
             End If
-            If Me.TextBox9.Text = "Rwanda" Then
-                Me.PictureBox1.Image = My.Resources.rw
+
+            If Me.GetTextBox9().Text = "Russia" Then
+                Me.GetPictureBox1().Image = My.Resources.ru
+            End If
+            If Me.GetTextBox9().Text = "Rwanda" Then
+                Me.GetPictureBox1().Image = My.Resources.rw
             End If
             ' The test text starts with an accented character, so the same exact-character rule
             ' applies as for the other accented entries.
-            If Me.TextBox9.Text = "Réunion" Then
-                Me.PictureBox1.Image = My.Resources.re
+            If Me.GetTextBox9().Text = "Réunion" Then
+                Me.GetPictureBox1().Image = My.Resources.re
             End If
-            If Me.TextBox9.Text = "Saint Helena" Then
-                Me.PictureBox1.Image = My.Resources.sh
+            If Me.GetTextBox9().Text = "Saint Helena" Then
+                Me.GetPictureBox1().Image = My.Resources.sh
             End If
-            If Me.TextBox9.Text = "Saint Kitts and Nevis" Then
-                Me.PictureBox1.Image = My.Resources.kn
+            If Me.GetTextBox9().Text = "Saint Kitts and Nevis" Then
+                Me.GetPictureBox1().Image = My.Resources.kn
             End If
-            If Me.TextBox9.Text = "Saint Lucia" Then
-                Me.PictureBox1.Image = My.Resources.lc
+            If Me.GetTextBox9().Text = "Saint Lucia" Then
+                Me.GetPictureBox1().Image = My.Resources.lc
             End If
-            If Me.TextBox9.Text = "Saint Pierre and Miquelon" Then
-                Me.PictureBox1.Image = My.Resources.pm
+            If Me.GetTextBox9().Text = "Saint Pierre and Miquelon" Then
+                Me.GetPictureBox1().Image = My.Resources.pm
             End If
-            If Me.TextBox9.Text = "Saint Vincent and the Grenadines" Then
-                Me.PictureBox1.Image = My.Resources.vc
-            End If
-
-            If Me.TextBox9.Text = "Samoa" Then
-                Me.PictureBox1.Image = My.Resources.ws
+            If Me.GetTextBox9().Text = "Saint Vincent and the Grenadines" Then
+                Me.GetPictureBox1().Image = My.Resources.vc
             End If
 
-            If Me.TextBox9.Text = "San Marino" Then
-                Me.PictureBox1.Image = My.Resources.sm
-            End If
-            If Me.TextBox9.Text = "Sao Tome and Principe" Then
-                Me.PictureBox1.Image = My.Resources.st
-            End If
-            If Me.TextBox9.Text = "Saudi Arabia" Then
-                Me.PictureBox1.Image = My.Resources.sa
-            End If
-            If Me.TextBox9.Text = "Senegal" Then
-                Me.PictureBox1.Image = My.Resources.sn
+            If Me.GetTextBox9().Text = "Samoa" Then
+                Me.GetPictureBox1().Image = My.Resources.ws
             End If
 
-            If Me.TextBox9.Text = "Serbia" Then
-                Me.PictureBox1.Image = My.Resources.rs
+            If Me.GetTextBox9().Text = "San Marino" Then
+                Me.GetPictureBox1().Image = My.Resources.sm
+            End If
+            If Me.GetTextBox9().Text = "Sao Tome and Principe" Then
+                Me.GetPictureBox1().Image = My.Resources.st
+            End If
+            If Me.GetTextBox9().Text = "Saudi Arabia" Then
+                Me.GetPictureBox1().Image = My.Resources.sa
+            End If
+            If Me.GetTextBox9().Text = "Senegal" Then
+                Me.GetPictureBox1().Image = My.Resources.sn
             End If
 
-            If Me.TextBox9.Text = "Seychelles" Then
-                Me.PictureBox1.Image = My.Resources.sc
-            End If
-            If Me.TextBox9.Text = "Sierra Leone" Then
-                Me.PictureBox1.Image = My.Resources.sl
-            End If
-            If Me.TextBox9.Text = "Singapore" Then
-                Me.PictureBox1.Image = My.Resources.sg
-            End If
-            If Me.TextBox9.Text = "Slovakia" Then
-                Me.PictureBox1.Image = My.Resources.sk
-            End If
-            If Me.TextBox9.Text = "Slovenia" Then
-                Me.PictureBox1.Image = My.Resources.si
-            End If
-            If Me.TextBox9.Text = "Solomon Islands" Then
-                Me.PictureBox1.Image = My.Resources.sb
-            End If
-            If Me.TextBox9.Text = "Somalia" Then
-                Me.PictureBox1.Image = My.Resources.so
-            End If
-            If Me.TextBox9.Text = "South Africa" Then
-                Me.PictureBox1.Image = My.Resources.za
-            End If
-            If Me.TextBox9.Text = "South Korea" Then
-                Me.PictureBox1.Image = My.Resources.kr
+            If Me.GetTextBox9().Text = "Serbia" Then
+                Me.GetPictureBox1().Image = My.Resources.rs
             End If
 
-            If Me.TextBox9.Text = "Spain" Then
-                Me.PictureBox1.Image = My.Resources.es
+            If Me.GetTextBox9().Text = "Seychelles" Then
+                Me.GetPictureBox1().Image = My.Resources.sc
+            End If
+            If Me.GetTextBox9().Text = "Sierra Leone" Then
+                Me.GetPictureBox1().Image = My.Resources.sl
+            End If
+            If Me.GetTextBox9().Text = "Singapore" Then
+                Me.GetPictureBox1().Image = My.Resources.sg
+            End If
+            If Me.GetTextBox9().Text = "Slovakia" Then
+                Me.GetPictureBox1().Image = My.Resources.sk
+            End If
+            If Me.GetTextBox9().Text = "Slovenia" Then
+                Me.GetPictureBox1().Image = My.Resources.si
+            End If
+            If Me.GetTextBox9().Text = "Solomon Islands" Then
+                Me.GetPictureBox1().Image = My.Resources.sb
+            End If
+            If Me.GetTextBox9().Text = "Somalia" Then
+                Me.GetPictureBox1().Image = My.Resources.so
+            End If
+            If Me.GetTextBox9().Text = "South Africa" Then
+                Me.GetPictureBox1().Image = My.Resources.za
+            End If
+            If Me.GetTextBox9().Text = "South Korea" Then
+                Me.GetPictureBox1().Image = My.Resources.kr
             End If
 
-            If Me.TextBox9.Text = "Sri Lanka" Then
-                Me.PictureBox1.Image = My.Resources.lk
+            If Me.GetTextBox9().Text = "Spain" Then
+                Me.GetPictureBox1().Image = My.Resources.es
             End If
 
-            If Me.TextBox9.Text = "Sudan" Then
-                Me.PictureBox1.Image = My.Resources.sd
+            If Me.GetTextBox9().Text = "Sri Lanka" Then
+                Me.GetPictureBox1().Image = My.Resources.lk
             End If
 
-            If Me.TextBox9.Text = "Suriname" Then
-                Me.PictureBox1.Image = My.Resources.sr
+            If Me.GetTextBox9().Text = "Sudan" Then
+                Me.GetPictureBox1().Image = My.Resources.sd
             End If
 
-            If Me.TextBox9.Text = "Swaziland" Then
-                Me.PictureBox1.Image = My.Resources.sz
-            End If
-            If Me.TextBox9.Text = "Sweden" Then
-                Me.PictureBox1.Image = My.Resources.se
-            End If
-            If Me.TextBox9.Text = "Switzerland" Then
-                Me.PictureBox1.Image = My.Resources.ch
-            End If
-            If Me.TextBox9.Text = "Syria" Then
-                Me.PictureBox1.Image = My.Resources.sy
-            End If
-            If Me.TextBox9.Text = "Taiwan" Then
-                Me.PictureBox1.Image = My.Resources.tw
+            If Me.GetTextBox9().Text = "Suriname" Then
+                Me.GetPictureBox1().Image = My.Resources.sr
             End If
 
-
-            If Me.TextBox9.Text = "Tajikistan" Then
-                Me.PictureBox1.Image = My.Resources.tj
+            If Me.GetTextBox9().Text = "Swaziland" Then
+                Me.GetPictureBox1().Image = My.Resources.sz
             End If
-
-            If Me.TextBox9.Text = "Tanzania" Then
-                Me.PictureBox1.Image = My.Resources.tz
+            If Me.GetTextBox9().Text = "Sweden" Then
+                Me.GetPictureBox1().Image = My.Resources.se
             End If
-            If Me.TextBox9.Text = "Thailand" Then
-                Me.PictureBox1.Image = My.Resources.th
+            If Me.GetTextBox9().Text = "Switzerland" Then
+                Me.GetPictureBox1().Image = My.Resources.ch
             End If
-
-            If Me.TextBox9.Text = "Togo" Then
-                Me.PictureBox1.Image = My.Resources.tg
+            If Me.GetTextBox9().Text = "Syria" Then
+                Me.GetPictureBox1().Image = My.Resources.sy
             End If
-
-            If Me.TextBox9.Text = "Tokelau" Then
-                Me.PictureBox1.Image = My.Resources.tk
-            End If
-
-            If Me.TextBox9.Text = "Tonga" Then
-                Me.PictureBox1.Image = My.Resources._to
-            End If
-            If Me.TextBox9.Text = "Trinidad and Tobago" Then
-                Me.PictureBox1.Image = My.Resources.tt
-            End If
-            If Me.TextBox9.Text = "Tunisia" Then
-                Me.PictureBox1.Image = My.Resources.tn
-            End If
-            If Me.TextBox9.Text = "Turkey" Then
-                Me.PictureBox1.Image = My.Resources.tr
-            End If
-            If Me.TextBox9.Text = "Turkmenistan" Then
-                Me.PictureBox1.Image = My.Resources.tm
-            End If
-            If Me.TextBox9.Text = "Turks and Caicos Islands" Then
-                Me.PictureBox1.Image = My.Resources.tc
-            End If
-            If Me.TextBox9.Text = "Tuvalu" Then
-                Me.PictureBox1.Image = My.Resources.tv
-            End If
-
-            If Me.TextBox9.Text = "Uganda" Then
-                Me.PictureBox1.Image = My.Resources.ug
-            End If
-
-            If Me.TextBox9.Text = "Ukraine" Then
-                Me.PictureBox1.Image = My.Resources.ua
-            End If
-
-            If Me.TextBox9.Text = "United Arab Emirates" Then
-                Me.PictureBox1.Image = My.Resources.ae
+            If Me.GetTextBox9().Text = "Taiwan" Then
+                Me.GetPictureBox1().Image = My.Resources.tw
             End If
 
 
-            If Me.TextBox9.Text = "United Kingdom" Then
-                Me.PictureBox1.Image = My.Resources.gb
+            If Me.GetTextBox9().Text = "Tajikistan" Then
+                Me.GetPictureBox1().Image = My.Resources.tj
+            End If
+
+            If Me.GetTextBox9().Text = "Tanzania" Then
+                Me.GetPictureBox1().Image = My.Resources.tz
+            End If
+            If Me.GetTextBox9().Text = "Thailand" Then
+                Me.GetPictureBox1().Image = My.Resources.th
+            End If
+
+            If Me.GetTextBox9().Text = "Togo" Then
+                Me.GetPictureBox1().Image = My.Resources.tg
+            End If
+
+            If Me.GetTextBox9().Text = "Tokelau" Then
+                Me.GetPictureBox1().Image = My.Resources.tk
+            End If
+
+            If Me.GetTextBox9().Text = "Tonga" Then
+                Me.GetPictureBox1().Image = My.Resources._to
+            End If
+            If Me.GetTextBox9().Text = "Trinidad and Tobago" Then
+                Me.GetPictureBox1().Image = My.Resources.tt
+            End If
+            If Me.GetTextBox9().Text = "Tunisia" Then
+                Me.GetPictureBox1().Image = My.Resources.tn
+            End If
+            If Me.GetTextBox9().Text = "Turkey" Then
+                Me.GetPictureBox1().Image = My.Resources.tr
+            End If
+            If Me.GetTextBox9().Text = "Turkmenistan" Then
+                Me.GetPictureBox1().Image = My.Resources.tm
+            End If
+            If Me.GetTextBox9().Text = "Turks and Caicos Islands" Then
+                Me.GetPictureBox1().Image = My.Resources.tc
+            End If
+            If Me.GetTextBox9().Text = "Tuvalu" Then
+                Me.GetPictureBox1().Image = My.Resources.tv
+            End If
+
+            If Me.GetTextBox9().Text = "Uganda" Then
+                Me.GetPictureBox1().Image = My.Resources.ug
+            End If
+
+            If Me.GetTextBox9().Text = "Ukraine" Then
+                Me.GetPictureBox1().Image = My.Resources.ua
+            End If
+
+            If Me.GetTextBox9().Text = "United Arab Emirates" Then
+                Me.GetPictureBox1().Image = My.Resources.ae
+            End If
+
+
+            If Me.GetTextBox9().Text = "United Kingdom" Then
+                Me.GetPictureBox1().Image = My.Resources.gb
             End If
 
             ' "United States" is also tested at the top of the list. This block runs later, so its
             ' resource is the one that remains for that text.
-            If Me.TextBox9.Text = "United States" Then
-                Me.PictureBox1.Image = My.Resources.us
+            If Me.GetTextBox9().Text = "United States" Then
+                Me.GetPictureBox1().Image = My.Resources.us
             End If
-            If Me.TextBox9.Text = "Uruguay" Then
-                Me.PictureBox1.Image = My.Resources.uy
-            End If
-
-            If Me.TextBox9.Text = "Uzbekistan" Then
-                Me.PictureBox1.Image = My.Resources.uz
-            End If
-            If Me.TextBox9.Text = "Vanuatu" Then
-                Me.PictureBox1.Image = My.Resources.vu
-            End If
-            If Me.TextBox9.Text = "Vatican City" Then
-                Me.PictureBox1.Image = My.Resources.va
-            End If
-            If Me.TextBox9.Text = "Venezuela" Then
-                Me.PictureBox1.Image = My.Resources.ve
-            End If
-            If Me.TextBox9.Text = "Vietnam" Then
-                Me.PictureBox1.Image = My.Resources.vn
-            End If
-            If Me.TextBox9.Text = "Virgin Islands, British" Then
-                Me.PictureBox1.Image = My.Resources.vg
-            End If
-            If Me.TextBox9.Text = "Virgin Islands, U.S." Then
-                Me.PictureBox1.Image = My.Resources.vi
+            If Me.GetTextBox9().Text = "Uruguay" Then
+                Me.GetPictureBox1().Image = My.Resources.uy
             End If
 
-            If Me.TextBox9.Text = "Yemen" Then
-                Me.PictureBox1.Image = My.Resources.ye
+            If Me.GetTextBox9().Text = "Uzbekistan" Then
+                Me.GetPictureBox1().Image = My.Resources.uz
             End If
-            If Me.TextBox9.Text = "Zambia" Then
-                Me.PictureBox1.Image = My.Resources.zm
+            If Me.GetTextBox9().Text = "Vanuatu" Then
+                Me.GetPictureBox1().Image = My.Resources.vu
             End If
-            If Me.TextBox9.Text = "Zimbabwe" Then
-                Me.PictureBox1.Image = My.Resources.zw
+            If Me.GetTextBox9().Text = "Vatican City" Then
+                Me.GetPictureBox1().Image = My.Resources.va
+            End If
+            If Me.GetTextBox9().Text = "Venezuela" Then
+                Me.GetPictureBox1().Image = My.Resources.ve
+            End If
+            If Me.GetTextBox9().Text = "Vietnam" Then
+                Me.GetPictureBox1().Image = My.Resources.vn
+            End If
+            If Me.GetTextBox9().Text = "Virgin Islands, British" Then
+                Me.GetPictureBox1().Image = My.Resources.vg
+            End If
+            If Me.GetTextBox9().Text = "Virgin Islands, U.S." Then
+                Me.GetPictureBox1().Image = My.Resources.vi
+            End If
+
+            If Me.GetTextBox9().Text = "Yemen" Then
+                Me.GetPictureBox1().Image = My.Resources.ye
+            End If
+            If Me.GetTextBox9().Text = "Zambia" Then
+                Me.GetPictureBox1().Image = My.Resources.zm
+            End If
+            If Me.GetTextBox9().Text = "Zimbabwe" Then
+                Me.GetPictureBox1().Image = My.Resources.zw
             End If
             ' This matches only this exact string, including the non-ASCII character in the middle
             ' and the lower-case letters. Text that differs in any character skips it.
-            If Me.TextBox9.Text = "zimbabweÿzimbabwe" Then
-                Me.PictureBox1.Image = My.Resources.vn
+            If Me.GetTextBox9().Text = "zimbabweÿzimbabwe" Then
+                Me.GetPictureBox1().Image = My.Resources.vn
             End If
-            If Me.TextBox9.Text = "Wallis and Futuna" Then
-                Me.PictureBox1.Image = My.Resources.wf
+            If Me.GetTextBox9().Text = "Wallis and Futuna" Then
+                Me.GetPictureBox1().Image = My.Resources.wf
             End If
             ' This and the "None" test below are literal matches on those words. They apply only
             ' when TextBox9 holds exactly that text after GeoIP() runs.
-            If Me.TextBox9.Text = "UNKNOWN" Then
-                Me.PictureBox1.Image = My.Resources.eh
+            If Me.GetTextBox9().Text = "UNKNOWN" Then
+                Me.GetPictureBox1().Image = My.Resources.eh
             End If
             ' "Bosnia" is a separate entry from "Bosnia and Herzegovina". The shorter text does
             ' not match the longer test, and the longer text does not match this one.
-            If Me.TextBox9.Text = "Bosnia" Then
-                Me.PictureBox1.Image = My.Resources.ba
+            If Me.GetTextBox9().Text = "Bosnia" Then
+                Me.GetPictureBox1().Image = My.Resources.ba
             End If
-            If Me.TextBox9.Text = "None" Then
-                Me.PictureBox1.Image = My.Resources.zm
+            If Me.GetTextBox9().Text = "None" Then
+                Me.GetPictureBox1().Image = My.Resources.zm
             End If
             ' "Algeria" is tested earlier as well, so for that text this later assignment is the
             ' one left in PictureBox1.
-            If Me.TextBox9.Text = "Algeria" Then
-                Me.PictureBox1.Image = My.Resources.dz
+            If Me.GetTextBox9().Text = "Algeria" Then
+                Me.GetPictureBox1().Image = My.Resources.dz
             End If
 
 
@@ -801,22 +801,22 @@ Partial Public Class Main
             MsgBox("Could't Connect To Server")
             ' TextBox1 is reset along with the output fields. This overwrites the address the user
             ' typed, and the next lookup uses "???" unless the field is edited first.
-            Me.TextBox1.Text = "???"
-            Me.TextBox2.Text = "???"
-            Me.TextBox3.Text = "???"
-            Me.TextBox4.Text = "???"
-            Me.TextBox5.Text = "???"
-            Me.TextBox6.Text = "???"
-            Me.TextBox7.Text = "???"
-            Me.TextBox8.Text = "???"
+            Me.GetTextBox1().Text = "???"
+            Me.GetTextBox2().Text = "???"
+            Me.GetTextBox3().Text = "???"
+            Me.GetTextBox4().Text = "???"
+            Me.GetTextBox5().Text = "???"
+            Me.GetTextBox6().Text = "???"
+            Me.GetTextBox7().Text = "???"
+            Me.GetTextBox8().Text = "???"
             ' TextBox9 now holds "???". None of the country tests use that text, so if this field
             ' is read again it selects no flag.
-            Me.TextBox9.Text = "???"
-            Me.TextBox10.Text = "???"
-            Me.TextBox11.Text = "???"
+            Me.GetTextBox9().Text = "???"
+            Me.GetTextBox10().Text = "???"
+            Me.GetTextBox11().Text = "???"
             ' All twelve boxes get the same placeholder, so a single check for "???" in any of
             ' them shows that the last lookup failed.
-            Me.TextBox12.Text = "???"
+            Me.GetTextBox12().Text = "???"
         End Try
     End Sub
 End Class

@@ -839,6 +839,58 @@ Partial Public Class Main
     ' The service's last answer, read by GeoIP().
     Private _cachedText As String
 
+    Friend Function GetTextBox1() As System.Windows.Forms.TextBox
+        Return Me.TextBox1
+    End Function
+
+    Friend Function GetTextBox2() As System.Windows.Forms.TextBox
+        Return Me.TextBox2
+    End Function
+
+    Friend Function GetTextBox3() As System.Windows.Forms.TextBox
+        Return Me.TextBox3
+    End Function
+
+    Friend Function GetTextBox4() As System.Windows.Forms.TextBox
+        Return Me.TextBox4
+    End Function
+
+    Friend Function GetTextBox5() As System.Windows.Forms.TextBox
+        Return Me.TextBox5
+    End Function
+
+    Friend Function GetTextBox6() As System.Windows.Forms.TextBox
+        Return Me.TextBox6
+    End Function
+
+    Friend Function GetTextBox7() As System.Windows.Forms.TextBox
+        Return Me.TextBox7
+    End Function
+
+    Friend Function GetTextBox8() As System.Windows.Forms.TextBox
+        Return Me.TextBox8
+    End Function
+
+    Friend Function GetTextBox9() As System.Windows.Forms.TextBox
+        Return Me.TextBox9
+    End Function
+
+    Friend Function GetTextBox10() As System.Windows.Forms.TextBox
+        Return Me.TextBox10
+    End Function
+
+    Friend Function GetTextBox11() As System.Windows.Forms.TextBox
+        Return Me.TextBox11
+    End Function
+
+    Friend Function GetTextBox12() As System.Windows.Forms.TextBox
+        Return Me.TextBox12
+    End Function
+
+    Friend Function GetPictureBox1() As System.Windows.Forms.PictureBox
+        Return Me.PictureBox1
+    End Function
+
     ''' <summary>
     ''' Fills TextBox2 to TextBox12 from the service's XML answer in _cachedText. An answer that is
     ''' not XML throws, and the caller's Catch handles it.
